@@ -28,7 +28,7 @@ Partial Public Class Form1
     End Function
     Dim OrigCarbsVar As String = ""
     Dim OrigCaloriesVar As String = ""
-    Dim serverPathString As String = ""
+    Friend serverPathString As String = ""
     Dim ColoredVehiclePath As String = "UserCode\CavRnMods\ColoredVehicles\"
     ''' <summary>
     ''' Fills dbTools with one row per .cs file in the Tool folder: the tool name, its durability
@@ -459,15 +459,11 @@ Partial Public Class Form1
             Try
                 'all other stuff
                 Dim all As New List(Of Control)
-                ' Every remaining CheckBox takes one line, in FindControlRecursive order. Adding,
-                ' removing or reordering check boxes on the form changes which line each one
-                ' reads.
+                ' Every CheckBox takes one line, in FindControlRecursive order, as btnSave_Click
+                ' writes them; ckWeightIndependently is among them again. Adding, removing or
+                ' reordering check boxes on the form changes which line each one reads.
                 For Each item As CheckBox In FindControlRecursive(all, Me, GetType(CheckBox))
-                    ' ckWeightIndependently was already read earlier, so reading it again would
-                    ' shift every following value.
-                    If item.Name <> "ckWeightIndependently" Then
-                        item.Checked = ReadEcoServerConfig.ReadLine
-                    End If
+                    item.Checked = ReadEcoServerConfig.ReadLine
                 Next
             Catch ex As Exception
             End Try

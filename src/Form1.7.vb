@@ -61,15 +61,15 @@ Partial Public Class Form1
                     SrReader.Dispose()
 
 
-                    ' The value searched for comes from the generated .cs beside the override, not
-                    ' from the override itself.
-                    Dim _OrginalValue As String = Get_Durability(_SaveDirectory & "\" & dbTools.Rows(i).Cells(0).Value & ".cs")
+                    ' The value searched for comes from the override being rewritten, so a later
+                    ' save finds the divisor that the previous one wrote.
+                    Dim _OrginalValue As String = Get_Durability(_OverridePath)
 
 
                     ' The text only changes if the override holds exactly "DurabilityMax / <value
-                    ' from the .cs>f". For example, "DurabilityMax / 500f" becomes "DurabilityMax
-                    ' / 750f" for a cell value of 750. If the override already holds a different
-                    ' number, nothing matches and the file is written back unchanged.
+                    ' read above>f". For example, "DurabilityMax / 500f" becomes "DurabilityMax
+                    ' / 750f" for a cell value of 750. If the DurabilityRate line is not in its exact
+                    ' form, nothing matches and the file is written back unchanged.
                     _getText = Replace(_getText, "DurabilityMax / " & _OrginalValue & "f", "DurabilityMax / " & dbTools.Rows(i).Cells(1).Value & "f")
 
                     Dim FILE_NAME As String = _OverridePath

@@ -115,7 +115,7 @@ Partial Public Class Form1
             ' 5000000)' gives position 3, slots '12' and weight '5000000' once spaces and ')' are
             ' removed.
             Dim valueStorage3 As String = InStr(valueStorage2, ",")
-            Dim valueStorage4 As String = Replace(Left(valueStorage2, valueStorage3 - 1), " ", "")
+            Dim valueStorage4 As String = Replace(Strings.Left(valueStorage2, valueStorage3 - 1), " ", "")
             Dim valueStorage5 As String = Replace(Replace(Mid(valueStorage2, valueStorage3 + 1), " ", ""), ")", "")
 
 
@@ -304,10 +304,10 @@ Partial Public Class Form1
                 ' method catches that here, while the excavator block below ignores such failures.
                 ' For example, '12, 2000000, ...' gives '12' and '2000000', and the match needs
                 ' exactly ', ' between them in the source.
-                Dim valX3 As String = Replace(Left(valX, valX2 - 1), " ", "")
+                Dim valX3 As String = Replace(Strings.Left(valX, valX2 - 1), " ", "")
                 Dim valX4 As String = Mid(valX, valX2 + 1)
                 Dim valX5 As String = InStr(valX4, ",")
-                Dim valX6 As String = Replace(Left(valX4, valX5 - 1), " ", "")
+                Dim valX6 As String = Replace(Strings.Left(valX4, valX5 - 1), " ", "")
                 fs = Replace(fs, "this.GetComponent<VehicleToolComponent>().Initialize(" & valX3 & ", " & valX6 & ",", "this.GetComponent<VehicleToolComponent>().Initialize(" & txtSlotsSkidSteer.Text & ", " & txtWeightSkidSteer.Text & ",")
             End If
         End If
@@ -317,10 +317,10 @@ Partial Public Class Form1
                 Try
                     Dim valX As String = GetValueGrow(fs, "this.GetComponent<VehicleToolComponent>().Initialize(")
                     Dim valX2 As String = InStr(valX, ",")
-                    Dim valX3 As String = Replace(Left(valX, valX2 - 1), " ", "")
+                    Dim valX3 As String = Replace(Strings.Left(valX, valX2 - 1), " ", "")
                     Dim valX4 As String = Mid(valX, valX2 + 1)
                     Dim valX5 As String = InStr(valX4, ",")
-                    Dim valX6 As String = Replace(Left(valX4, valX5 - 1), " ", "")
+                    Dim valX6 As String = Replace(Strings.Left(valX4, valX5 - 1), " ", "")
                     fs = Replace(fs, "this.GetComponent<VehicleToolComponent>().Initialize(" & valX3 & ", " & valX6 & ",", "this.GetComponent<VehicleToolComponent>().Initialize(" & txtSlotsExcavator.Text & ", " & txtWeightExcavator.Text & ",")
                 Catch ex As Exception
                 End Try
@@ -338,10 +338,10 @@ Partial Public Class Form1
                     ' VehicleUtilities.GetInventoryRestriction(this))' becomes '24, 5000000,'.
                     Dim valX As String = Replace(GetValueGrow(fs, "this.GetComponent<PublicStorageComponent>().Initialize("), ", VehicleUtilities.GetInventoryRestriction(this))", ",")
                     Dim valX2 As String = InStr(valX, ",")
-                    Dim valX3 As String = Replace(Left(valX, valX2 - 1), " ", "")
+                    Dim valX3 As String = Replace(Strings.Left(valX, valX2 - 1), " ", "")
                     Dim valX4 As String = Mid(valX, valX2 + 1)
                     Dim valX5 As String = InStr(valX4, ",")
-                    Dim valX6 As String = Replace(Left(valX4, valX5 - 1), " ", "")
+                    Dim valX6 As String = Replace(Strings.Left(valX4, valX5 - 1), " ", "")
                     fs = Replace(fs, "this.GetComponent<PublicStorageComponent>().Initialize(" & valX3 & ", " & valX6 & ",", "this.GetComponent<PublicStorageComponent>().Initialize(" & txtSlotsSteamTractor.Text & ", " & txtWeightSteamTractor.Text & ",")
                 Catch ex As Exception
                 End Try
