@@ -1,0 +1,15 @@
+// Stand-in for a game server source, written for Eco Server Extra Configuration from the lines it reads.
+
+namespace Eco.Mods.TechTree
+{
+    using Eco.Gameplay.Items;
+    using Eco.Shared.Localization;
+    using Eco.Shared.Serialization;
+
+    [Serialized]
+    [LocDisplayName("Mining Skill Scroll")]
+    [Weight(100)]
+    public partial class MiningSkillScroll : SkillScroll<MiningSkill, MiningSkillBook>
+    {
+    }
+}

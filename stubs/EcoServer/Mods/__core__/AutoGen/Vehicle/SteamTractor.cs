@@ -1,0 +1,24 @@
+// Stand-in for a game server source, written for Eco Server Extra Configuration from the lines it reads.
+
+namespace Eco.Mods.TechTree
+{
+    using Eco.Gameplay.Items;
+    using Eco.Shared.Localization;
+    using Eco.Shared.Serialization;
+
+    [Serialized]
+    [LocDisplayName("Steam Tractor")]
+    [Weight(15000)]
+    public partial class SteamTractorItem : WorldObjectItem<SteamTractorObject>
+    {
+    }
+
+    public partial class SteamTractorObject : PhysicsWorldObject
+    {
+        protected override void Initialize()
+        {
+            base.Initialize();
+            this.GetComponent<PublicStorageComponent>().Initialize(24, 5000000, VehicleUtilities.GetInventoryRestriction(this));
+        }
+    }
+}

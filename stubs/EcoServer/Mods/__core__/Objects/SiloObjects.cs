@@ -1,0 +1,16 @@
+// Stand-in for a game server source, written for Eco Server Extra Configuration from the lines it reads.
+
+namespace Eco.Mods.TechTree
+{
+    using Eco.Gameplay.Items;
+    using Eco.Shared.Localization;
+    using Eco.Shared.Serialization;
+
+    public partial class StorageSiloObject
+    {
+        protected override void PostInitialize()
+        {
+            base.PostInitialize();
+        }
+    }
+}
