@@ -119,9 +119,9 @@ Partial Public Class Form1
             Dim valueStorage5 As String = Replace(Replace(Mid(valueStorage2, valueStorage3 + 1), " ", ""), ")", "")
 
 
-            ' When neither Maximum nor independent weight is chosen, every cart gets the shared
-            ' cart weight instead of its own.
-            If ckCarts_Maximum.Checked = False And ckWeightIndependently.Checked = False Then
+            ' When Maximum is chosen without independent weights, a cart whose slots are set
+            ' gets the shared cart weight too; otherwise it keeps its own.
+            If ckCarts_Maximum.Checked = True And ckWeightIndependently.Checked = False Then
                 valueStorage5 = txtWeightCarts.Text
             End If
             ' If a comma is left in valueStorage5, the call has more than two arguments, and no
@@ -636,6 +636,8 @@ Partial Public Class Form1
             fileP = Replace(Replace(fileP, ".override.cs", ".cs"), "UserCode", "__core__")
             DoChanges_VehicleAndCraftingStationRange(fs, fileP)
             DoChangesCampsite(fs, fileP)
+            DoChangesTrees(fs, fileP)
+            CraftableMilk(fs, fileP)
         Else
 
             Dim dirPath As String = Path.GetDirectoryName(fileP)
@@ -659,8 +661,7 @@ Partial Public Class Form1
                 objWrite.Dispose()
             End If
 
-            ' Paths already under UserCode also get the tree and milk steps, which the core branch
-            ' does not run.
+            ' Paths already under UserCode get the same follow-on steps as the core branch.
             DoChanges_VehicleAndCraftingStationRange(fs, fileP)
             DoChangesCampsite(fs, fileP)
             DoChangesTrees(fs, fileP)
