@@ -1,17 +1,13 @@
 Public Class CookTests
     Inherits UiTest
 
-    Private Function Ingredient(f As Form1, name As String) As DataGridViewRow
-        Return f.dbINGREDIENTS.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = name)
-    End Function
-
     <Fact>
     Public Sub Cook_WritesTheFoodFromEachStationsTemplate()
         Dim f = Start()
         Directory.CreateDirectory(Override("AutoGen/Food"))
         Click(f.btnLoadIngr)
-        Ingredient(f, "Bread").Cells(1).Value = "2" : Ingredient(f, "Bread").Cells(2).Value = True
-        Ingredient(f, "Wood in General").Cells(1).Value = "3" : Ingredient(f, "Wood in General").Cells(2).Value = True
+        Row(f.dbINGREDIENTS, "Bread").Cells(1).Value = "2" : Row(f.dbINGREDIENTS, "Bread").Cells(2).Value = True
+        Row(f.dbINGREDIENTS, "Wood in General").Cells(1).Value = "3" : Row(f.dbINGREDIENTS, "Wood in General").Cells(2).Value = True
         Dim skills = {"CampfireCookingSkill", "MillingSkill", "CookingSkill", "AdvancedBakingSkill", "AdvancedCookingSkill", "AdvancedCookingSkill"}
         For i = 0 To 5
             f.txtTypeOf.SelectedIndex = i
@@ -36,9 +32,9 @@ Public Class CookTests
         Click(f.btnLoadIngr)
         f.txtTAG.Text = " " : f.txtOUTPUT.Text = ""
         Click(f.btnCook)
-        Ingredient(f, "Bread").Cells(1).Value = "2" : Ingredient(f, "Bread").Cells(2).Value = True
-        Ingredient(f, "Rope").Cells(1).Value = "0" : Ingredient(f, "Rope").Cells(2).Value = True
-        Ingredient(f, "Brick").Cells(1).Value = "a lot" : Ingredient(f, "Brick").Cells(2).Value = True
+        Row(f.dbINGREDIENTS, "Bread").Cells(1).Value = "2" : Row(f.dbINGREDIENTS, "Bread").Cells(2).Value = True
+        Row(f.dbINGREDIENTS, "Rope").Cells(1).Value = "0" : Row(f.dbINGREDIENTS, "Rope").Cells(2).Value = True
+        Row(f.dbINGREDIENTS, "Brick").Cells(1).Value = "a lot" : Row(f.dbINGREDIENTS, "Brick").Cells(2).Value = True
         f.txtTAG.Text = "Food" : f.txtOUTPUT.Text = "1"
         Click(f.btnCook)
 

@@ -10,10 +10,6 @@ Public Class GridTests
         Return f
     End Function
 
-    Private Function Row(grid As DataGridView, name As String) As DataGridViewRow
-        Return grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = name)
-    End Function
-
     <Fact>
     Public Sub Food_LoadListsNutrition_AndSaveWritesIt()
         Dim f = StartApplied()

@@ -1,10 +1,6 @@
 Public Class PackTests
     Inherits UiTest
 
-    Private Function Row(grid As DataGridView, name As String) As DataGridViewRow
-        Return grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = name)
-    End Function
-
     <Fact>
     Public Sub StartPack_LoadsTheCampsiteInventory_AndApplyWritesTheSelection()
         Dim f = Start()

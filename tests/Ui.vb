@@ -38,6 +38,11 @@ Public MustInherit Class UiTest
         Return Path.Combine(Server, "Mods", "UserCode", file)
     End Function
 
+    ''' <summary>The row of a grid whose first cell shows name.</summary>
+    Protected Function Row(grid As DataGridView, name As String) As DataGridViewRow
+        Return grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(0).Value) = name)
+    End Function
+
     Protected Function Read(file As String) As String
         Return IO.File.ReadAllText(file)
     End Function
