@@ -1,13 +1,24 @@
 Public Class CookTests
     Inherits UiTest
 
-    <Fact>
-    Public Sub Cook_WritesTheFoodFromEachStationsTemplate()
+    ''' <summary>The form with the ingredients loaded and the food folder that Cook writes into.</summary>
+    Private Function StartWithIngredients() As Form1
         Dim f = Start()
         Directory.CreateDirectory(Override("AutoGen/Food"))
         Click(f.btnLoadIngr)
-        Row(f.dbINGREDIENTS, "Bread").Cells(1).Value = "2" : Row(f.dbINGREDIENTS, "Bread").Cells(2).Value = True
-        Row(f.dbINGREDIENTS, "Wood in General").Cells(1).Value = "3" : Row(f.dbINGREDIENTS, "Wood in General").Cells(2).Value = True
+        Return f
+    End Function
+
+    Private Sub Tick(f As Form1, ingredient As String, amount As String)
+        Row(f.dbINGREDIENTS, ingredient).Cells(1).Value = amount
+        Row(f.dbINGREDIENTS, ingredient).Cells(2).Value = True
+    End Sub
+
+    <Fact>
+    Public Sub Cook_WritesTheFoodFromEachStationsTemplate()
+        Dim f = StartWithIngredients()
+        Tick(f, "Bread", "2")
+        Tick(f, "Wood in General", "3")
         Dim skills = {"CampfireCookingSkill", "MillingSkill", "CookingSkill", "AdvancedBakingSkill", "AdvancedCookingSkill", "AdvancedCookingSkill"}
         For i = 0 To 5
             f.txtTypeOf.SelectedIndex = i
@@ -27,14 +38,12 @@ Public Class CookTests
 
     <Fact>
     Public Sub Cook_RefusesEmptyFieldsAndBadAmounts_AndWritesNothing()
-        Dim f = Start()
-        Directory.CreateDirectory(Override("AutoGen/Food"))
-        Click(f.btnLoadIngr)
+        Dim f = StartWithIngredients()
         f.txtTAG.Text = " " : f.txtOUTPUT.Text = ""
         Click(f.btnCook)
-        Row(f.dbINGREDIENTS, "Bread").Cells(1).Value = "2" : Row(f.dbINGREDIENTS, "Bread").Cells(2).Value = True
-        Row(f.dbINGREDIENTS, "Rope").Cells(1).Value = "0" : Row(f.dbINGREDIENTS, "Rope").Cells(2).Value = True
-        Row(f.dbINGREDIENTS, "Brick").Cells(1).Value = "a lot" : Row(f.dbINGREDIENTS, "Brick").Cells(2).Value = True
+        Tick(f, "Bread", "2")
+        Tick(f, "Rope", "0")
+        Tick(f, "Brick", "a lot")
         f.txtTAG.Text = "Food" : f.txtOUTPUT.Text = "1"
         Click(f.btnCook)
 
