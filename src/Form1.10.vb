@@ -29,7 +29,8 @@ Partial Public Class Form1
         'Eco.Gameplay.Items.CraftingComponent crafting machines
         If ckRangeCraftingStations.Checked Then
             ' Spaces are stripped only for this check. The text is inserted as typed. Anything
-            ' non-numeric, including an empty box, disables the link line instead.
+            ' non-numeric, including an empty box, disables the link line of crafting stations
+            ' instead.
             If IsNumeric(Replace(txtRangeCraftingStations.Text, " ", "")) Then
                 ' Only files that initialize a "Crafting" minimap entry are treated as crafting
                 ' stations.
@@ -51,9 +52,9 @@ Partial Public Class Form1
                         fs = Replace(fs, "this.GetComponent<MinimapComponent>().Initialize(", "this.GetComponent<LinkComponent>().Initialize(" & txtRangeCraftingStations.Text & ");" & vbNewLine & "            this.GetComponent<MinimapComponent>().Initialize(")
                     End If
                 End If
-            Else
-                ' Commenting out the call, rather than deleting it, lets a later numeric run find
-                ' and restore it.
+            ElseIf fs.Contains("this.GetComponent<MinimapComponent>().Initialize(Localizer.DoStr(""Crafting""));") Then
+                ' Commenting out the call in a crafting station, rather than deleting it, lets a
+                ' later numeric run find and restore it.
                 fs = Replace(fs, "this.GetComponent<LinkComponent>().Initialize(", "//this.GetComponent<LinkComponent>().Initialize(")
             End If
         End If

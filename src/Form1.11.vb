@@ -106,14 +106,15 @@ Partial Public Class Form1
                 Else
                     fs = Replace(fs, "using Eco.Shared.IoC;" & vbCrLf & "using Eco.Gameplay.Skills;" & vbCrLf & "using Eco.Mods.TechTree;", "using Eco.Shared.IoC;")
                 End If
-            Else
+            ElseIf Not fs.Contains("Skill loggingSkill") Then
+                ' With no tree option ticked, the usings go only once no patch needs them.
                 fs = Replace(fs, "using Eco.Shared.IoC;" & vbCrLf & "using Eco.Gameplay.Skills;" & vbCrLf & "using Eco.Mods.TechTree;", "using Eco.Shared.IoC;")
             End If
 
             'Trees still show chunk
             If ckTreeDebris.Checked = True Then
                 If rbTreeEnableDestroyDebris.Checked = True Then
-                    If Not fs.Contains("//if logging skil >= 0 then auto destroy stump") Then
+                    If Not fs.Contains("//If logging skill >= 0 then stop spawning debris") Then
                         fs = Replace(fs, "                        World.SetBlock(this.Species.DebrisType, abovepos);
                         player.SpawnBlockEffect(abovepos, this.Species.DebrisType, BlockEffect.Place);
                         RoomData.QueueRoomTest(abovepos);

@@ -93,9 +93,8 @@ Partial Public Class Form1
                 ErrorMsg = ErrorMsg & vbNewLine & "Eco Server Path is not valid."
             End If
         Else
-            ' An error is raised only when the folder is missing and no EcoServer.exe exists under
-            ' that path.
-            If Not System.IO.Directory.Exists(serverPathString) Then
+            ' An error is raised when the folder is missing or holds no EcoServer.exe.
+            If Not System.IO.Directory.Exists(serverPathString) Or Not System.IO.File.Exists(serverPathString & "\EcoServer.exe") Then
                 If Not System.IO.File.Exists(serverPathString & "\EcoServer.exe") Then
                     If ErrorMsg = "" Then
                         ErrorMsg = "Eco Server Path is not valid."
@@ -151,8 +150,8 @@ Partial Public Class Form1
                     dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(3).Value = temp(2) '------- Calorie Rate
                     dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(4).Value = temp(3) '------- Movement Speed
                     dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(5).Value = temp(4) '------- Detection Range
-                    dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(6).Value = Replace(temp(5), """", "") '------- Default Description
-                    dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(7).Value = Replace(temp(5), """", "") '------- Description
+                    dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(6).Value = Replace(temp(5), """", "") '------- Description
+                    dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(7).Value = Replace(temp(5), """", "") '------- Original Description (hidden)
 
                     ' Carry weight stays editable only for names ending in "pack", matched
                     ' case-sensitively. Other rows lock that cell and show it black.
@@ -178,7 +177,7 @@ Partial Public Class Form1
                     ErrorMsg = ErrorMsg & vbNewLine & "Eco Server Path is not valid."
                 End If
             Else
-                If Not System.IO.Directory.Exists(serverPathString) Then
+                If Not System.IO.Directory.Exists(serverPathString) Or Not System.IO.File.Exists(serverPathString & "\EcoServer.exe") Then
                     If Not System.IO.File.Exists(serverPathString & "\EcoServer.exe") Then
                         If ErrorMsg = "" Then
                             ErrorMsg = "Eco Server Path is not valid."
@@ -251,10 +250,10 @@ Partial Public Class Form1
                 ProgressBar1.Value = 0
                 ProgressBar1.Visible = True
                 For x = 0 To dbClothing.Rows.Count - 1
-                    ' Every row needs a "<name>.override.cs" in that folder. A missing file
-                    ' throws, the outer handler ends the loop, and rows already written stay
-                    ' changed.
+                    ' Every row is written to "<name>.override.cs" in that folder. A row loaded
+                    ' from the core folder has none yet, so its core file is copied there first.
                     Dim tempFile As String = foundFiles & "\" & dbClothing.Rows(x).Cells(0).Value & ".override.cs"
+                    If Not System.IO.File.Exists(tempFile) Then System.IO.Directory.CreateDirectory(foundFiles) : System.IO.File.Copy(Replace(Replace(tempFile, ".override.cs", ".cs"), "UserCode", "__core__"), tempFile)
                     Dim clothing_file As New StreamReader(tempFile)
                     Dim clothing_file_body As String
                     clothing_file_body = clothing_file.ReadToEnd()
@@ -319,9 +318,10 @@ Partial Public Class Form1
 
                     If dbClothing.Rows(x).Cells(6).Value <> dbClothing.Rows(x).Cells(7).Value Then
                         ' Both description columns start equal. The file is searched for the
-                        ' column 7 text and it is replaced with the column 6 text, so column 7
-                        ' must still hold what is in the file.
+                        ' column 7 text and it is replaced with the column 6 text. Column 7 then
+                        ' takes the new text, so it still holds what is in the file.
                         clothing_file_body = Replace(clothing_file_body, "Localizer.DoStr(""" & dbClothing.Rows(x).Cells(7).Value & """);", "Localizer.DoStr(""" & dbClothing.Rows(x).Cells(6).Value & """);")
+                        dbClothing.Rows(x).Cells(7).Value = dbClothing.Rows(x).Cells(6).Value
                     End If
 
                     ' Overwrites the file with the edited body.
@@ -371,7 +371,7 @@ Partial Public Class Form1
                 ErrorMsg = ErrorMsg & vbNewLine & "Eco Server Path is not valid."
             End If
         Else
-            If Not System.IO.Directory.Exists(serverPathString) Then
+            If Not System.IO.Directory.Exists(serverPathString) Or Not System.IO.File.Exists(serverPathString & "\EcoServer.exe") Then
                 If Not System.IO.File.Exists(serverPathString & "\EcoServer.exe") Then
                     If ErrorMsg = "" Then
                         ErrorMsg = "Eco Server Path is not valid."

@@ -41,9 +41,9 @@ Partial Public Class Form1
         If Replace(serverPathString, " ", "") = "" Then
             If errMessage = "" Then errMessage = "Eco Server Path is not valid." Else errMessage &= vbNewLine & "Eco Server Path is not valid."
         Else
-            ' The path is rejected only when it is not an existing directory and EcoServer.exe
-            ' cannot be found under it either.
-            If System.IO.Directory.Exists(serverPathString) = False Then
+            ' The path is rejected when it is not an existing directory or EcoServer.exe cannot be
+            ' found under it.
+            If System.IO.Directory.Exists(serverPathString) = False Or System.IO.File.Exists(serverPathString & "\EcoServer.exe") = False Then
                 If System.IO.File.Exists(serverPathString & "\EcoServer.exe") = False Then
                     If errMessage = "" Then errMessage = "Eco Server Path is not valid." Else errMessage &= vbNewLine & "Eco Server Path is not valid."
                 End If
@@ -156,7 +156,9 @@ Partial Public Class Form1
                         End If
                     Else
                         If OpenBracket = True Or CloseBracket = True Then
-                            If line.Contains("{") Or line.Contains("(") Or line.Contains("}") Then
+                            ' Every line between the markers is restored. After the closing
+                            ' marker, only a line with a brace or parenthesis is taken.
+                            If OpenBracket = True Or line.Contains("{") Or line.Contains("(") Or line.Contains("}") Then
                                 If ShovelContentBig.Text = "" Then
                                     'create append substring
                                     Dim substr As String
@@ -382,9 +384,9 @@ Partial Public Class Form1
 
             'ice box slots 2021.11.03
             Try
-                txtIceBoxSlots.Text = ReadEcoServerConfig.ReadLine
+                ' 8 is used when the file ends before the ice box line or reading it throws.
+                txtIceBoxSlots.Text = If(ReadEcoServerConfig.ReadLine, "8")
             Catch ex As Exception
-                ' 8 is used only when reading the ice box line throws.
                 txtIceBoxSlots.Text = "8"
             End Try
 

@@ -20,10 +20,9 @@ Partial Public Class Form1
                 msgString = msgString + vbNewLine + "Eco Server Path is not valid."
             End If
         Else
-            ' The path is reported only when the folder does not exist and EcoServer.exe is also
-            ' not found under it. An existing folder passes whether or not the executable is
-            ' inside.
-            If (Not System.IO.Directory.Exists(serverPathString)) Then
+            ' The path is reported when the folder does not exist or EcoServer.exe is not found
+            ' under it.
+            If (Not System.IO.Directory.Exists(serverPathString)) Or (Not System.IO.File.Exists(serverPathString & "\EcoServer.exe")) Then
                 If (Not System.IO.File.Exists(serverPathString & "\EcoServer.exe")) Then
                     If msgString = "" Then
                         msgString = "Eco Server Path is not valid."
@@ -342,10 +341,9 @@ Partial Public Class Form1
         End If
 
         ' Commas become periods only after validation, because C# numeric literals use a period.
-        ' Example: "1,5" becomes "1.5". Only the fields listed here are rewritten. Other numeric
-        ' fields, such as stockpile slots, ranges, skid steer, excavator and steam tractor values,
-        ' keep their text as typed.
-        serverPathString = Replace(serverPathString, ",", ".")
+        ' Example: "1,5" becomes "1.5". Only the fields listed here are rewritten; the server path
+        ' keeps its commas. Other numeric fields, such as stockpile slots, ranges, skid steer,
+        ' excavator and steam tractor values, keep their text as typed.
         ' The rewritten values stay in the text boxes, so the user sees the period form after the
         ' click.
         txtGrowRate.Text = Replace(txtGrowRate.Text, ",", ".")

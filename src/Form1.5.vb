@@ -14,9 +14,9 @@ Partial Public Class Form1
                 msgtosend = msgtosend & vbNewLine & "Eco Server Path is not valid."
             End If
         Else
-            ' An error is only recorded when the path is not an existing folder and has no
+            ' An error is recorded when the path is not an existing folder or has no
             ' EcoServer.exe under it.
-            If System.IO.Directory.Exists(serverPathString) = False Then
+            If System.IO.Directory.Exists(serverPathString) = False Or System.IO.File.Exists(serverPathString & "\EcoServer.exe") = False Then
                 If System.IO.File.Exists(serverPathString & "\EcoServer.exe") = False Then
                     If msgtosend = "" Then
                         msgtosend = "Eco Server Path is not valid."
@@ -103,7 +103,7 @@ Partial Public Class Form1
                     msgtosend = msgtosend & vbNewLine & "Eco Server Path is not valid."
                 End If
             Else
-                If System.IO.Directory.Exists(serverPathString) = False Then
+                If System.IO.Directory.Exists(serverPathString) = False Or System.IO.File.Exists(serverPathString & "\EcoServer.exe") = False Then
                     If System.IO.File.Exists(serverPathString & "\EcoServer.exe") = False Then
                         If msgtosend = "" Then
                             msgtosend = "Eco Server Path is not valid."
@@ -193,10 +193,10 @@ Partial Public Class Form1
             Dim put_to_mod_path As String
             For x = 0 To dbReceipies.Rows.Count - 1
                 ' The file name is rebuilt from cell 0 plus ".override.cs", so cell 0 must
-                ' keep the bare name the loader stored. A missing file throws here, the outer
-                ' Catch shows the generic message, and files already written for earlier rows
-                ' stay changed.
+                ' keep the bare name the loader stored. A row loaded from the core folder has no
+                ' override yet, so its core file is copied there first.
                 put_to_mod_path = Mods_path & "\" & dbReceipies.Rows(x).Cells(0).Value & ".override.cs"
+                If Not System.IO.File.Exists(put_to_mod_path) Then System.IO.Directory.CreateDirectory(Mods_path) : System.IO.File.Copy(Replace(Replace(put_to_mod_path, ".override.cs", ".cs"), "UserCode", "__core__"), put_to_mod_path)
                 Dim reader As New System.IO.StreamReader(put_to_mod_path)
                 Dim myContent_modded As String = reader.ReadToEnd
                 reader.Close()
@@ -204,12 +204,14 @@ Partial Public Class Form1
                 ' The padding inside these strings is written into the mod file as is.
                 Dim FoodNutrition As String = "public override Nutrients Nutrition             => new Nutrients() { Carbs = " & dbReceipies.Rows(x).Cells(1).Value & ", Fat = " & dbReceipies.Rows(x).Cells(2).Value & ", Protein = " & dbReceipies.Rows(x).Cells(3).Value & ", Vitamins = " & dbReceipies.Rows(x).Cells(4).Value & "};"
                 Dim FoodCalories As String = "public override float Calories                  => " & dbReceipies.Rows(x).Cells(5).Value & ";"
-                ' Cells 6 and 7 hold the exact text read from this file at load time. Replace
-                ' only rewrites a line whose text still matches them character for character,
-                ' spaces included. If the file changed since loading, that line is left as it
-                ' was.
+                ' Cells 6 and 7 hold the exact text read from this file at load time, and take
+                ' the new text once it is written, so a later save finds it. Replace only
+                ' rewrites a line whose text still matches them character for character, spaces
+                ' included. If the file changed otherwise, that line is left as it was.
                 myContent_modded = Replace(myContent_modded, dbReceipies.Rows(x).Cells(6).Value, FoodNutrition)
                 myContent_modded = Replace(myContent_modded, dbReceipies.Rows(x).Cells(7).Value, FoodCalories)
+                dbReceipies.Rows(x).Cells(6).Value = FoodNutrition
+                dbReceipies.Rows(x).Cells(7).Value = FoodCalories
 
                 ' The StreamWriter overwrites the whole file with the modified content.
                 Dim writer As StreamWriter = New StreamWriter(put_to_mod_path)
@@ -219,11 +221,10 @@ Partial Public Class Form1
                 writer.Close()
                 writer.Dispose()
                 Try
-                    ' Whatever this division yields is converted to the bar's Integer value.
-                    ' Example with 10 rows: x = 0 gives 10, and x = 9 gives 10.9, which
-                    ' becomes 11. With 1 row, x = 0 gives 100. A value above the bar's Maximum
-                    ' throws, and the empty Catch lets the loop carry on.
-                    ProgressBar1.Value = (x + 100) / dbReceipies.Rows.Count
+                    ' Percent of rows done, converted to the bar's Integer value. Example with
+                    ' 10 rows: x = 0 gives 10, and x = 9 gives 100. A value above the bar's
+                    ' Maximum throws, and the empty Catch lets the loop carry on.
+                    ProgressBar1.Value = (x + 1) * 100 / dbReceipies.Rows.Count
                 Catch ex As Exception
                 End Try
             Next x

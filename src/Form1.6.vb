@@ -38,6 +38,9 @@ Partial Public Class Form1
         If Not Replace(txtVITAMINS.Text, " ", "") <> "" Then
             If toThrow = "" Then toThrow = "Vitamins cannot be empty" Else toThrow &= vbNewLine & "Vitamins cannot be empty"
         End If
+        If Not Replace(txtCALORIES.Text, " ", "") <> "" Then
+            If toThrow = "" Then toThrow = "Calories cannot be empty" Else toThrow &= vbNewLine & "Calories cannot be empty"
+        End If
         If Not Replace(txtLOCALIZERDESCRIPTION.Text, " ", "") <> "" Then
             If toThrow = "" Then toThrow = "Localization Description cannot be empty" Else toThrow &= vbNewLine & "Localization Description cannot be empty"
         End If
@@ -65,6 +68,8 @@ Partial Public Class Form1
             ' Column 2 is the include checkbox, column 1 the amount, column 3 the item class and
             ' column 0 the shown name. Only checked rows are counted or emitted.
             If dbINGREDIENTS.Rows(i).Cells(2).Value = True Then 'Check if checkbox is true
+                ' As with the crafting time, a comma becomes the '.' of a C# literal.
+                dbINGREDIENTS.Rows(i).Cells(1).Value = Replace(dbINGREDIENTS.Rows(i).Cells(1).Value, ",", ".")
                 ' An amount of "0" or one that is blank after removing spaces counts as wrong. A
                 ' non-numeric amount is counted separately and not as a valid ingredient.
                 If dbINGREDIENTS.Rows(i).Cells(1).Value <> "0" And Replace(dbINGREDIENTS.Rows(i).Cells(1).Value, " ", "") <> "" And Not IsNothing(dbINGREDIENTS.Rows(i).Cells(1).Value) Then
@@ -196,8 +201,9 @@ Partial Public Class Form1
         If Replace(serverPathString, " ", "") = "" Then
             If toThrow = "" Then toThrow = "Eco Server Path is not valid." Else toThrow &= vbNewLine & "Eco Server Path is not valid."
         Else
-            ' The path is rejected when it is blank or when the folder does not exist.
-            If Not Directory.Exists(serverPathString) Then
+            ' The path is rejected when it is blank, the folder does not exist or it holds no
+            ' EcoServer.exe.
+            If Not Directory.Exists(serverPathString) Or Not File.Exists(serverPathString & "\EcoServer.exe") Then
                 If Not File.Exists(serverPathString & "\EcoServer.exe") Then
                     If toThrow = "" Then toThrow = "Eco Server Path is not valid." Else toThrow &= vbNewLine & "Eco Server Path is not valid."
                 End If

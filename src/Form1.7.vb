@@ -53,8 +53,9 @@ Partial Public Class Form1
                 If dbTools.Rows(i).Cells(2).Value = True Then
                     Dim _OverridePath As String = _SaveDirectory & "\" & dbTools.Rows(i).Cells(0).Value & ".override.cs"
 
-                    ' A missing override file throws here without being caught. Rows before it
-                    ' have already been rewritten and later rows are left untouched.
+                    ' A tool loaded from the core folder has no override yet, so its core file
+                    ' is copied there first.
+                    If Not System.IO.File.Exists(_OverridePath) Then System.IO.Directory.CreateDirectory(_SaveDirectory) : System.IO.File.Copy(Replace(Replace(_OverridePath, ".override.cs", ".cs"), "UserCode", "__core__"), _OverridePath)
                     Dim SrReader As New System.IO.StreamReader(_OverridePath)
                     Dim _getText As String = SrReader.ReadToEnd()
                     SrReader.Close()
@@ -114,8 +115,8 @@ Partial Public Class Form1
                 _allerrors += vbNewLine & "Eco Server Path is not valid."
             End If
         Else
-            ' An existing directory is accepted without checking for EcoServer.exe.
-            If Not System.IO.Directory.Exists(serverPathString) Then
+            ' A directory is accepted only when it holds EcoServer.exe.
+            If Not System.IO.Directory.Exists(serverPathString) Or Not System.IO.File.Exists(serverPathString & "\EcoServer.exe") Then
 
                 If Not System.IO.File.Exists(serverPathString & "\EcoServer.exe") Then
                     If _allerrors = "" Then
@@ -184,8 +185,8 @@ Partial Public Class Form1
 
 
             For i2 As Integer = 0 To _Catagories.Count - 1 Step 1
-                ' If a category folder is missing, this throws and leaves the grids partly filled,
-                ' since they were already cleared.
+                ' A missing category folder is skipped, and its grid stays empty.
+                If Not System.IO.Directory.Exists(_MainPath & _Catagories(i2)) Then Continue For
                 Dim objDir = New System.IO.DirectoryInfo(_MainPath & _Catagories(i2))
                 For Each file As System.IO.FileSystemInfo In objDir.EnumerateFileSystemInfos
                     If file.FullName.EndsWith(".cs") Then
@@ -325,9 +326,8 @@ ReStart:
                 If _iCaught = True Then
                     If legne.StartsWith("            { typeof") Then
                         ' This turns "            { typeof(XItem), 5 }," into "XItem;5;". An entry
-                        ' with no trailing comma keeps its closing brace, so it comes out as
-                        ' "XItem;5}".
-                        _CampSite.Add(Replace(Replace(Replace(Replace(legne, "            { typeof(", ""), "), ", ";"), "},", ";"), " ", ""))
+                        ' with no trailing comma ends in "}", which becomes ";" as well.
+                        _CampSite.Add(Replace(Replace(Replace(Replace(Replace(legne, "            { typeof(", ""), "), ", ";"), "},", ";"), "}", ";"), " ", ""))
                     ElseIf legne = "        };" Then
                         ' Reading stops at the first "        };" after the method header. If that
                         ' line never appears, the rest of the file is scanned and every later "{
@@ -509,28 +509,27 @@ end1:
 
     Private Sub dbPSPVehicles_MouseUp(sender As Object, e As MouseEventArgs) Handles dbPSPFood.MouseUp, dbPSPSeeds.MouseUp, dbPSPBlocks.MouseUp, dbPSPTools.MouseUp, dbPSPItems.MouseUp, dbPSPVehicles.MouseUp, dbPSPSkillScrolls.MouseUp
         Try
-            ' Committing the edit of checkbox column 2 makes the new tick visible to the sums. If
-            ' an earlier grid has no current cell, the exception skips EndEdit on the grids after
-            ' it.
-            If dbPSPFood.CurrentCell.ColumnIndex = 2 Then
+            ' Committing the edit of checkbox column 2 makes the new tick visible to the sums. A
+            ' grid with no current cell is passed over.
+            If dbPSPFood.CurrentCell?.ColumnIndex = 2 Then
                 dbPSPFood.EndEdit()
             End If
-            If dbPSPSeeds.CurrentCell.ColumnIndex = 2 Then
+            If dbPSPSeeds.CurrentCell?.ColumnIndex = 2 Then
                 dbPSPSeeds.EndEdit()
             End If
-            If dbPSPBlocks.CurrentCell.ColumnIndex = 2 Then
+            If dbPSPBlocks.CurrentCell?.ColumnIndex = 2 Then
                 dbPSPBlocks.EndEdit()
             End If
-            If dbPSPItems.CurrentCell.ColumnIndex = 2 Then
+            If dbPSPItems.CurrentCell?.ColumnIndex = 2 Then
                 dbPSPItems.EndEdit()
             End If
-            If dbPSPTools.CurrentCell.ColumnIndex = 2 Then
+            If dbPSPTools.CurrentCell?.ColumnIndex = 2 Then
                 dbPSPTools.EndEdit()
             End If
-            If dbPSPVehicles.CurrentCell.ColumnIndex = 2 Then
+            If dbPSPVehicles.CurrentCell?.ColumnIndex = 2 Then
                 dbPSPVehicles.EndEdit()
             End If
-            If dbPSPSkillScrolls.CurrentCell.ColumnIndex = 2 Then
+            If dbPSPSkillScrolls.CurrentCell?.ColumnIndex = 2 Then
                 dbPSPSkillScrolls.EndEdit()
             End If
         Catch ex As Exception

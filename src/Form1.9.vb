@@ -223,10 +223,10 @@ Partial Public Class Form1
 
             valueStorage2 = GetValueGrow(fs, "this.GetComponent<PublicStorageComponent>().Initialize(")
             If valueStorage2 <> "" And valueStorage2.Contains(",") = False Then
-                ' This match needs a space before the closing parenthesis, and the rewritten call
-                ' has none. So once this block, or the silo or stockpile block below, rewrites a
-                ' single-argument call, the later blocks no longer match it.
-                fs = Replace(fs, "this.GetComponent<PublicStorageComponent>().Initialize(" & valueStorage2 & " )", "this.GetComponent<PublicStorageComponent>().Initialize(" & txtStorageBoxSlots.Text & ")")
+                ' The captured value already ends with the closing parenthesis. Once this block
+                ' rewrites a single-argument call, the silo and stockpile blocks below match it
+                ' again, so the last ticked of the three sets it.
+                fs = Replace(fs, "this.GetComponent<PublicStorageComponent>().Initialize(" & valueStorage2, "this.GetComponent<PublicStorageComponent>().Initialize(" & txtStorageBoxSlots.Text & ")")
             End If
 
         End If
@@ -254,7 +254,7 @@ Partial Public Class Form1
             If valueStorage2 <> "" And valueStorage2.Contains(",") = False Then
                 ' Single-argument PublicStorageComponent calls in any file, not only in silos, get
                 ' the powered silo value.
-                fs = Replace(fs, "this.GetComponent<PublicStorageComponent>().Initialize(" & valueStorage2 & " )", "this.GetComponent<PublicStorageComponent>().Initialize(" & txtPoweredStorageSilo.Text & ")")
+                fs = Replace(fs, "this.GetComponent<PublicStorageComponent>().Initialize(" & valueStorage2, "this.GetComponent<PublicStorageComponent>().Initialize(" & txtPoweredStorageSilo.Text & ")")
             End If
         End If
 
@@ -266,7 +266,7 @@ Partial Public Class Form1
 
             valueStorage2 = GetValueGrow(fs, "this.GetComponent<PublicStorageComponent>().Initialize(")
             If valueStorage2 <> "" And valueStorage2.Contains(",") = False Then
-                fs = Replace(fs, "this.GetComponent<PublicStorageComponent>().Initialize(" & valueStorage2 & " )", "this.GetComponent<PublicStorageComponent>().Initialize(" & txtDefaultStockpileSlots.Text & ")")
+                fs = Replace(fs, "this.GetComponent<PublicStorageComponent>().Initialize(" & valueStorage2, "this.GetComponent<PublicStorageComponent>().Initialize(" & txtDefaultStockpileSlots.Text & ")")
             End If
         End If
 
@@ -392,7 +392,9 @@ Partial Public Class Form1
         ElseIf rbNumberHeightLimit.Checked Then
             Dim valH As String = GetValue_NoQuestionMark(fs, "storage.Storage.AddInvRestriction(new StockpileStackRestriction(")
             fs = fs.Replace("storage.Storage.AddInvRestriction(new StockpileStackRestriction(" & valH & "))", "storage.Storage.AddInvRestriction(new StockpileStackRestriction(" & txtHeightLimitNumber.Text & "))")
-            Do While fs.Contains("//storage.Storage.AddInvRestriction(new StockpileStackRestriction(" & valH & "))")
+            ' The Replace above also changed the number inside a commented call, so the loop
+            ' looks for the new number and reads the value again before each restore.
+            Do While fs.Contains("//storage.Storage.AddInvRestriction(new StockpileStackRestriction(" & txtHeightLimitNumber.Text & "))")
                 fs = fs.Replace("//storage.Storage.AddInvRestriction(new StockpileStackRestriction(" & valH & "))", "storage.Storage.AddInvRestriction(new StockpileStackRestriction(" & txtHeightLimitNumber.Text & "))")
                 valH = GetValue_NoQuestionMark(fs, "storage.Storage.AddInvRestriction(new StockpileStackRestriction(")
             Loop

@@ -34,6 +34,7 @@ Public Class ApplyTests
             ranges(i).Text = CStr(i + 2)
         Next
         f.rbTreeEnableDestroyDebris.Checked = True : f.rbTreeEnableDestroyStumps.Checked = True : f.rbTreeEnablePickupTree.Checked = True
+        IO.File.WriteAllText(Core("Objects/ShelfObject.cs"), "            this.GetComponent<PublicStorageComponent>().Initialize(12);")
 
         Click(f.Button1)
 
@@ -47,6 +48,8 @@ Public Class ApplyTests
         Expect("Objects/StorageChest.override.cs", "storage.Initialize(40);", "//storage.Storage.AddInvRestriction(new NotCarriedRestriction());")
         Expect("Objects/PoweredStorageSilo.override.cs", "storage.Initialize(150);", "//this.GetComponent<PublicStorageComponent>().Storage.AddInvRestriction(new SiloRestriction());")
         Expect("Objects/TinyStockpileObject.override.cs", "storage.Initialize(30);")
+        ' A single-argument call takes the storage box, silo and stockpile slots in turn.
+        Expect("Objects/ShelfObject.override.cs", "PublicStorageComponent>().Initialize(30);")
         Expect("Objects/StockpileObject.override.cs", "storage.Initialize(30);", "StockpileStackRestriction(3));",
                "PublicStorageComponent>();" & vbNewLine & "            this.GetComponent<LinkComponent>().Initialize(12);")
         Expect("Objects/SiloObjects.override.cs", "base.PostInitialize();" & vbNewLine & "            this.GetComponent<LinkComponent>().Initialize(14);")
@@ -124,6 +127,40 @@ Public Class ApplyTests
         shovel = Read(Override("Items/ShovelItem.override.cs"))
         Assert.Contains(vbTab & vbTab & "public override InteractResult OnActInteract", shovel)
         Assert.DoesNotContain("//" & vbTab & vbTab & "public override", shovel)
+        Assert.Equal(3, shovel.Split({vbNewLine & "            else" & vbNewLine}, StringSplitOptions.None).Length)
+    End Sub
+
+    <Fact>
+    Public Sub LaterApplies_KeepWhatEarlierOnesWrote()
+        Dim f = Start()
+        f.ckTreeStumps.Checked = True : f.rbTreeEnableDestroyStumps.Checked = True
+        f.ckApplyStorageBoxRange.Checked = True : f.txtStorageBoxRange.Text = "6"
+        Click(f.Button1)
+        f.ckTreeDebris.Checked = True : f.rbTreeEnableDestroyDebris.Checked = True
+        f.ckRangeCraftingStations.Checked = True : f.txtRangeCraftingStations.Text = ""
+        Click(f.Button1)
+
+        Assert.Contains("stop spawning debris", Read(Override("Objects/TreeObject.override.cs")))
+        Assert.DoesNotContain("//this.GetComponent<LinkComponent>", Read(Override("Objects/StorageChestObject.override.cs")))
+
+        f.ckTreeDebris.Checked = False : f.ckTreeStumps.Checked = False
+        Click(f.Button1)
+        Assert.Contains("using Eco.Gameplay.Skills;", Read(Override("Objects/TreeObject.override.cs")))
+    End Sub
+
+    <Fact>
+    Public Sub Apply_TakesAServerPathWithAComma()
+        Dim f = Start()
+        Dim folder = Path.Combine(Server, "eco,1")
+        Directory.CreateDirectory(folder)
+        Directory.Move(Path.Combine(Server, "Mods"), Path.Combine(folder, "Mods"))
+        IO.File.Move(Path.Combine(Server, "EcoServer.exe"), Path.Combine(folder, "EcoServer.exe"))
+        f.txtEcoServerPath.Text = folder
+        f.ckApplyAirPolution.Checked = True
+        Click(f.Button1)
+
+        Assert.Equal({"All Done! Please restart your server to apply the changes."}, Messages)
+        Assert.True(IO.File.Exists(Path.Combine(folder, "Mods", "UserCode", "AutoGen", "WorldObject", "BlastFurnace.override.cs")))
     End Sub
 
     <Fact>

@@ -17,7 +17,7 @@ Public Class CookTests
     <Fact>
     Public Sub Cook_WritesTheFoodFromEachStationsTemplate()
         Dim f = StartWithIngredients()
-        Tick(f, "Bread", "2")
+        Tick(f, "Bread", "1,5")
         Tick(f, "Wood in General", "3")
         Dim skills = {"CampfireCookingSkill", "MillingSkill", "CookingSkill", "AdvancedBakingSkill", "AdvancedCookingSkill", "AdvancedCookingSkill"}
         For i = 0 To 5
@@ -28,7 +28,7 @@ Public Class CookTests
             Assert.DoesNotMatch("\{[A-Z]+\}", t)
             Assert.Contains("public partial class Pie" & i & "Item : FoodItem", t)
             Assert.Contains("[RequiresSkill(typeof(" & skills(i) & "), 1)]", t)
-            Assert.Contains("new IngredientElement(typeof(BreadItem) , 2, typeof(" & skills(i) & ")", t)
+            Assert.Contains("new IngredientElement(typeof(BreadItem) , 1.5, typeof(" & skills(i) & ")", t)
             Assert.Contains("new IngredientElement(""Wood"" , 3, typeof(" & skills(i) & ")", t)
             Assert.Contains("CraftingComponent.AddRecipe(typeof(" & f.txtTypeOf.Text.Replace(" ", "") & "Object), this);", t)
             Assert.Contains("Calories                  => 2000;", t)
@@ -39,15 +39,15 @@ Public Class CookTests
     <Fact>
     Public Sub Cook_RefusesEmptyFieldsAndBadAmounts_AndWritesNothing()
         Dim f = StartWithIngredients()
-        f.txtTAG.Text = " " : f.txtOUTPUT.Text = ""
+        f.txtTAG.Text = " " : f.txtOUTPUT.Text = "" : f.txtCALORIES.Text = ""
         Click(f.btnCook)
         Tick(f, "Bread", "2")
         Tick(f, "Rope", "0")
         Tick(f, "Brick", "a lot")
-        f.txtTAG.Text = "Food" : f.txtOUTPUT.Text = "1"
+        f.txtTAG.Text = "Food" : f.txtOUTPUT.Text = "1" : f.txtCALORIES.Text = "900"
         Click(f.btnCook)
 
-        Assert.Equal({"Tag cannot be empty" & vbNewLine & "Output cannot be empty" & vbNewLine & "You cannot make food without ingridients",
+        Assert.Equal({"Tag cannot be empty" & vbNewLine & "Calories cannot be empty" & vbNewLine & "Output cannot be empty" & vbNewLine & "You cannot make food without ingridients",
                       "There are some Ingridients without Amount." & vbNewLine & "You cannot make food from nothing. I tried it and failed miserably." & vbNewLine &
                       "There are some Ingridients with Alphanumeric Amount." & vbNewLine & "You cannot make food using words and symbols. In the best case scenario, using words and symbols, you may make a poem."},
                      Messages)

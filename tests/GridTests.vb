@@ -23,7 +23,10 @@ Public Class GridTests
         Dim t = Read(Override("AutoGen/Food/Bread.override.cs"))
         Assert.Contains("new Nutrients() { Carbs = 33, Fat = 4, Protein = 6, Vitamins = 2};", t)
         Assert.Contains("Calories                  => 650;", t)
-        Assert.Equal({"Food Nutrition is saved! Please restart your server to apply the changes."}, Messages)
+        bread.Cells(1).Value = "34"
+        Click(f.btnSaveReceipies)
+        Assert.Contains("Carbs = 34, Fat = 4", Read(Override("AutoGen/Food/Bread.override.cs")))
+        Assert.Equal(2, Messages.FindAll(Function(m) m = "Food Nutrition is saved! Please restart your server to apply the changes.").Count)
     End Sub
 
     <Fact>
@@ -45,7 +48,40 @@ Public Class GridTests
         Assert.Contains("Localizer.DoStr(""A bigger bag."");", t)
         Assert.Contains("{ get { return false ; } }" & vbNewLine & vbNewLine & "        private static Dictionary<UserStatType, float> flatStats = new Dictionary<UserStatType, float>()" &
                         vbNewLine & "        {" & vbNewLine & "{ UserStatType.MaxCalories, 5},", Read(Override("AutoGen/Clothing/BasicHat.override.cs")))
-        Assert.Equal({"Clothes saved! Please restart your server and get dressed like a king!"}, Messages)
+        pack.Cells(6).Value = "The biggest bag."
+        Click(f.btnSaveClothes)
+        Assert.Contains("Localizer.DoStr(""The biggest bag."");", Read(Override("AutoGen/Clothing/Backpack.override.cs")))
+        Assert.Equal(2, Messages.FindAll(Function(m) m = "Clothes saved! Please restart your server and get dressed like a king!").Count)
+    End Sub
+
+    <Fact>
+    Public Sub Saves_WriteTheOverridesOfGridsLoadedFromTheCore()
+        Dim f = Start()
+        Click(f.btnLoadReceipe)
+        Row(f.dbReceipies, "Bread").Cells(1).Value = "33"
+        Click(f.btnSaveReceipies)
+        Click(f.btnLoadClothes)
+        Row(f.dbClothing, "Backpack").Cells(6).Value = "A bigger bag."
+        Click(f.btnSaveClothes)
+        Click(f.btnLoadTools)
+        Row(f.dbTools, "StoneAxe").Cells(1).Value = "750" : Row(f.dbTools, "StoneAxe").Cells(2).Value = True
+        Click(f.btnSaveTools)
+
+        Assert.Contains("Carbs = 33, Fat = 4", Read(Override("AutoGen/Food/Bread.override.cs")))
+        Assert.Contains("Localizer.DoStr(""A bigger bag."");", Read(Override("AutoGen/Clothing/Backpack.override.cs")))
+        Assert.Contains("DurabilityMax / 750f;", Read(Override("AutoGen/Tool/StoneAxe.override.cs")))
+        Assert.Equal({"Food Nutrition is saved! Please restart your server to apply the changes.",
+                      "Clothes saved! Please restart your server and get dressed like a king!", "Tool Durability applied successfuly"}, Messages)
+    End Sub
+
+    <Fact>
+    Public Sub Loads_RefuseAFolderThatHoldsNoServer()
+        Dim f = Start()
+        f.txtEcoServerPath.Text = Override("")
+        Click(f.btnLoadReceipe)
+        Click(f.btnLoadClothes)
+
+        Assert.Equal({"Eco Server Path is not valid.", "Eco Server Path is not valid."}, Messages)
     End Sub
 
     <Fact>

@@ -15,6 +15,8 @@ namespace Eco.Mods.TechTree
         {
             var dug = this.Dig(context.Player, context.BlockPosition.Value);
             if (dug) context.Player.MsgLoc($"Dug {this.MaxTake} blocks.");
+            else
+                context.Player.ErrorLoc($"Nothing to dig.");
             return base.OnActLeft(context);
         }
     }
