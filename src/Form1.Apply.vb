@@ -395,7 +395,7 @@ Partial Public Class Form1
             str_Error_CurrentDir = ""
             Try
 
-                Dim strTmp As String = "__core__"
+                Dim strModsFolder As String = "__core__"
                 Do
                     ' Each pass restarts the bar from zero. The progress shown therefore covers
                     ' one pass at a time, not both together.
@@ -419,15 +419,15 @@ Partial Public Class Form1
                                 ' Any top-level folder whose path ends in "Mods" is entered, not
                                 ' only one named exactly Mods.
                                 If di_DirMods.ToString.EndsWith("Mods") Then
-                                    For Each xx As FileSystemInfo In di_DirMods.EnumerateFileSystemInfos
+                                    For Each entryTwo As FileSystemInfo In di_DirMods.EnumerateFileSystemInfos
                                         Dim tmp As String = ""
                                         ' The entry's string form may already be a full path or
                                         ' just a name, so a full path is built either way before
                                         ' reading its attributes.
-                                        If xx.ToString.Contains(di_DirMods.ToString) Then
-                                            tmp = xx.ToString
+                                        If entryTwo.ToString.Contains(di_DirMods.ToString) Then
+                                            tmp = entryTwo.ToString
                                         Else
-                                            tmp = di_DirMods.ToString & "\" & xx.ToString
+                                            tmp = di_DirMods.ToString & "\" & entryTwo.ToString
                                         End If
                                         Try
 
@@ -439,9 +439,9 @@ Partial Public Class Form1
                                             ' short-circuit, GetAttributes runs even for
                                             ' extensionless entries, and if it throws, the Catch
                                             ' below skips the entry.
-                                            If xx.Extension = "" Or FileAttributes.Directory = File.GetAttributes(tmp) Then
-                                                Dim di_Dir_Current_Two As New DirectoryInfo(Replace(Replace(xx.FullName.ToString, "{", ""), "}", ""))
-                                                If di_Dir_Current_Two.ToString.EndsWith(strTmp) Then
+                                            If entryTwo.Extension = "" Or FileAttributes.Directory = File.GetAttributes(tmp) Then
+                                                Dim di_Dir_Current_Two As New DirectoryInfo(Replace(Replace(entryTwo.FullName.ToString, "{", ""), "}", ""))
+                                                If di_Dir_Current_Two.ToString.EndsWith(strModsFolder) Then
 
                                                     ' Each nesting level below repeats one rule: a
                                                     ' folder is entered one level deeper, and a .cs file
@@ -449,69 +449,64 @@ Partial Public Class Form1
                                                     ' level below the server folder, folders are
                                                     ' ignored. So .cs files more than eight folders
                                                     ' below __core__ or UserCode are never processed.
-                                                    For Each xxx As FileSystemInfo In di_Dir_Current_Two.EnumerateFileSystemInfos
+                                                    For Each entryThree As FileSystemInfo In di_Dir_Current_Two.EnumerateFileSystemInfos
                                                         Try
-                                                            str_Error_CurrentDir = xxx.FullName.ToString
+                                                            str_Error_CurrentDir = entryThree.FullName.ToString
                                                             ' At this level an empty extension marks a folder.
                                                             ' The deeper levels use isDir on the full path
                                                             ' instead.
-                                                            If xxx.Extension = "" Then
-                                                                Dim di_Dir_Current_Three As New DirectoryInfo(Replace(Replace(xxx.FullName.ToString, "{", ""), "}", ""))
-                                                                Dim str_ElvoLorMods As String
-
-                                                                If di_Dir_Current_Three.ToString.EndsWith("ElvoLorMods") Or di_Dir_Current_Three.ToString.Contains("UserCode") Then
-                                                                    str_ElvoLorMods = ""
-                                                                End If
-                                                                For Each xxxx As FileSystemInfo In di_Dir_Current_Three.EnumerateFileSystemInfos
-                                                                    str_Error_CurrentDir = xxxx.FullName.ToString
+                                                            If entryThree.Extension = "" Then
+                                                                Dim di_Dir_Current_Three As New DirectoryInfo(Replace(Replace(entryThree.FullName.ToString, "{", ""), "}", ""))
+                                                                For Each entryFour As FileSystemInfo In di_Dir_Current_Three.EnumerateFileSystemInfos
+                                                                    str_Error_CurrentDir = entryFour.FullName.ToString
                                                                     Try
                                                                         ' Each inner entry has its own Try, so a failure on
                                                                         ' one file or folder skips only that entry and the
                                                                         ' walk goes on to the next.
-                                                                        If isDir(xxxx.FullName) Then
-                                                                            Dim di_Dir_Current_Four As New DirectoryInfo(Replace(Replace(xxxx.FullName.ToString, "{", ""), "}", ""))
-                                                                            For Each xxxxx As FileSystemInfo In di_Dir_Current_Four.EnumerateFileSystemInfos
-                                                                                str_Error_CurrentDir = xxxxx.FullName.ToString
+                                                                        If isDir(entryFour.FullName) Then
+                                                                            Dim di_Dir_Current_Four As New DirectoryInfo(Replace(Replace(entryFour.FullName.ToString, "{", ""), "}", ""))
+                                                                            For Each entryFive As FileSystemInfo In di_Dir_Current_Four.EnumerateFileSystemInfos
+                                                                                str_Error_CurrentDir = entryFive.FullName.ToString
                                                                                 Try
-                                                                                    If isDir(xxxxx.FullName) Then
+                                                                                    If isDir(entryFive.FullName) Then
 
-                                                                                        Dim di_Dir_Current_Five As New DirectoryInfo(Replace(Replace(xxxxx.FullName.ToString, "{", ""), "}", ""))
-                                                                                        For Each xxxxxx As FileSystemInfo In di_Dir_Current_Five.EnumerateFileSystemInfos
-                                                                                            str_Error_CurrentDir = xxxxxx.FullName.ToString
+                                                                                        Dim di_Dir_Current_Five As New DirectoryInfo(Replace(Replace(entryFive.FullName.ToString, "{", ""), "}", ""))
+                                                                                        For Each entrySix As FileSystemInfo In di_Dir_Current_Five.EnumerateFileSystemInfos
+                                                                                            str_Error_CurrentDir = entrySix.FullName.ToString
                                                                                             Try
-                                                                                                If isDir(xxxxxx.FullName) Then
-                                                                                                    Dim di_Dir_Current_Six As New DirectoryInfo(Replace(Replace(xxxxxx.FullName.ToString, "{", ""), "}", ""))
-                                                                                                    For Each xxxxxxx As FileSystemInfo In di_Dir_Current_Six.EnumerateFileSystemInfos
-                                                                                                        str_Error_CurrentDir = xxxxxxx.FullName.ToString
+                                                                                                If isDir(entrySix.FullName) Then
+                                                                                                    Dim di_Dir_Current_Six As New DirectoryInfo(Replace(Replace(entrySix.FullName.ToString, "{", ""), "}", ""))
+                                                                                                    For Each entrySeven As FileSystemInfo In di_Dir_Current_Six.EnumerateFileSystemInfos
+                                                                                                        str_Error_CurrentDir = entrySeven.FullName.ToString
                                                                                                         Try
-                                                                                                            If isDir(xxxxxxx.FullName) Then
-                                                                                                                Dim di_Dir_Current_Seven As New DirectoryInfo(Replace(Replace(xxxxxxx.FullName.ToString, "{", ""), "}", ""))
-                                                                                                                For Each xxxxxxxx As FileSystemInfo In di_Dir_Current_Seven.EnumerateFileSystemInfos
-                                                                                                                    str_Error_CurrentDir = xxxxxxxx.FullName.ToString
+                                                                                                            If isDir(entrySeven.FullName) Then
+                                                                                                                Dim di_Dir_Current_Seven As New DirectoryInfo(Replace(Replace(entrySeven.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                For Each entryEight As FileSystemInfo In di_Dir_Current_Seven.EnumerateFileSystemInfos
+                                                                                                                    str_Error_CurrentDir = entryEight.FullName.ToString
                                                                                                                     Try
-                                                                                                                        If isDir(xxxxxxxx.FullName) Then
-                                                                                                                            Dim di_Dir_Current_Eight As New DirectoryInfo(Replace(Replace(xxxxxxxx.FullName.ToString, "{", ""), "}", ""))
-                                                                                                                            For Each xxxxxxxxx As FileSystemInfo In di_Dir_Current_Eight.EnumerateFileSystemInfos
-                                                                                                                                str_Error_CurrentDir = xxxxxxxxx.FullName.ToString
+                                                                                                                        If isDir(entryEight.FullName) Then
+                                                                                                                            Dim di_Dir_Current_Eight As New DirectoryInfo(Replace(Replace(entryEight.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                            For Each entryNine As FileSystemInfo In di_Dir_Current_Eight.EnumerateFileSystemInfos
+                                                                                                                                str_Error_CurrentDir = entryNine.FullName.ToString
                                                                                                                                 Try
-                                                                                                                                    If isDir(xxxxxxxxx.FullName) Then
-                                                                                                                                        Dim di_Dir_Current_Nine As New DirectoryInfo(Replace(Replace(xxxxxxxxx.FullName.ToString, "{", ""), "}", ""))
-                                                                                                                                        For Each xxxxxxxxxx As FileSystemInfo In di_Dir_Current_Nine.EnumerateFileSystemInfos
-                                                                                                                                            str_Error_CurrentDir = xxxxxxxxxx.FullName.ToString
+                                                                                                                                    If isDir(entryNine.FullName) Then
+                                                                                                                                        Dim di_Dir_Current_Nine As New DirectoryInfo(Replace(Replace(entryNine.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                                        For Each entryTen As FileSystemInfo In di_Dir_Current_Nine.EnumerateFileSystemInfos
+                                                                                                                                            str_Error_CurrentDir = entryTen.FullName.ToString
                                                                                                                                             Try
                                                                                                                                                 ' This is the deepest level. A folder here is
                                                                                                                                                 ' deliberately left empty-handed and not entered,
                                                                                                                                                 ' which is what bounds the recursion depth.
-                                                                                                                                                If isDir(xxxxxxxxxx.FullName) Then
-                                                                                                                                                ElseIf xxxxxxxxxx.Extension = ".cs" Then
+                                                                                                                                                If isDir(entryTen.FullName) Then
+                                                                                                                                                ElseIf entryTen.Extension = ".cs" Then
                                                                                                                                                     ' The whole file is read and the reader closed
                                                                                                                                                     ' before DoChanges runs, so this reader no longer
                                                                                                                                                     ' holds the file when DoChanges receives its path.
-                                                                                                                                                    Dim sr As New System.IO.StreamReader(Replace(Replace(xxxxxxxxxx.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                                                    Dim sr As New System.IO.StreamReader(Replace(Replace(entryTen.FullName.ToString, "{", ""), "}", ""))
                                                                                                                                                     Dim str As String = sr.ReadToEnd()
                                                                                                                                                     sr.Close()
                                                                                                                                                     sr.Dispose()
-                                                                                                                                                    DoChanges(str, xxxxxxxxxx.FullName.ToString)
+                                                                                                                                                    DoChanges(str, entryTen.FullName.ToString)
                                                                                                                                                     ' The counter advances only after DoChanges returns.
                                                                                                                                                     ' A file whose read or DoChanges call throws is
                                                                                                                                                     ' skipped and does not count toward progress.
@@ -532,12 +527,12 @@ Partial Public Class Form1
                                                                                                                                             End Try
                                                                                                                                         Next
 
-                                                                                                                                    ElseIf xxxxxxxxx.Extension = ".cs" Then
-                                                                                                                                        Dim sr As New System.IO.StreamReader(Replace(Replace(xxxxxxxxx.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                                    ElseIf entryNine.Extension = ".cs" Then
+                                                                                                                                        Dim sr As New System.IO.StreamReader(Replace(Replace(entryNine.FullName.ToString, "{", ""), "}", ""))
                                                                                                                                         Dim str As String = sr.ReadToEnd()
                                                                                                                                         sr.Close()
                                                                                                                                         sr.Dispose()
-                                                                                                                                        DoChanges(str, xxxxxxxxx.FullName.ToString)
+                                                                                                                                        DoChanges(str, entryNine.FullName.ToString)
                                                                                                                                         CurrentProcess += 1
                                                                                                                                         Try
                                                                                                                                             ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -550,12 +545,12 @@ Partial Public Class Form1
                                                                                                                                 End Try
                                                                                                                             Next
 
-                                                                                                                        ElseIf xxxxxxxx.Extension = ".cs" Then
-                                                                                                                            Dim sr As New System.IO.StreamReader(Replace(Replace(xxxxxxxx.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                        ElseIf entryEight.Extension = ".cs" Then
+                                                                                                                            Dim sr As New System.IO.StreamReader(Replace(Replace(entryEight.FullName.ToString, "{", ""), "}", ""))
                                                                                                                             Dim str As String = sr.ReadToEnd()
                                                                                                                             sr.Close()
                                                                                                                             sr.Dispose()
-                                                                                                                            DoChanges(str, xxxxxxxx.FullName.ToString)
+                                                                                                                            DoChanges(str, entryEight.FullName.ToString)
                                                                                                                             CurrentProcess += 1
                                                                                                                             Try
                                                                                                                                 ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -568,12 +563,12 @@ Partial Public Class Form1
                                                                                                                     End Try
                                                                                                                 Next
 
-                                                                                                            ElseIf xxxxxxx.Extension = ".cs" Then
-                                                                                                                Dim sr As New System.IO.StreamReader(Replace(Replace(xxxxxxx.FullName.ToString, "{", ""), "}", ""))
+                                                                                                            ElseIf entrySeven.Extension = ".cs" Then
+                                                                                                                Dim sr As New System.IO.StreamReader(Replace(Replace(entrySeven.FullName.ToString, "{", ""), "}", ""))
                                                                                                                 Dim str As String = sr.ReadToEnd()
                                                                                                                 sr.Close()
                                                                                                                 sr.Dispose()
-                                                                                                                DoChanges(str, xxxxxxx.FullName.ToString)
+                                                                                                                DoChanges(str, entrySeven.FullName.ToString)
                                                                                                                 CurrentProcess += 1
                                                                                                                 Try
                                                                                                                     ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -586,12 +581,12 @@ Partial Public Class Form1
                                                                                                         End Try
                                                                                                     Next
 
-                                                                                                ElseIf xxxxxx.Extension = ".cs" Then
-                                                                                                    Dim sr As New System.IO.StreamReader(Replace(Replace(xxxxxx.FullName.ToString, "{", ""), "}", ""))
+                                                                                                ElseIf entrySix.Extension = ".cs" Then
+                                                                                                    Dim sr As New System.IO.StreamReader(Replace(Replace(entrySix.FullName.ToString, "{", ""), "}", ""))
                                                                                                     Dim str As String = sr.ReadToEnd()
                                                                                                     sr.Close()
                                                                                                     sr.Dispose()
-                                                                                                    DoChanges(str, xxxxxx.FullName.ToString)
+                                                                                                    DoChanges(str, entrySix.FullName.ToString)
                                                                                                     CurrentProcess += 1
                                                                                                     Try
                                                                                                         ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -604,12 +599,12 @@ Partial Public Class Form1
                                                                                             End Try
                                                                                         Next
 
-                                                                                    ElseIf xxxxx.Extension = ".cs" Then
-                                                                                        Dim sr As New System.IO.StreamReader(Replace(Replace(xxxxx.FullName.ToString, "{", ""), "}", ""))
+                                                                                    ElseIf entryFive.Extension = ".cs" Then
+                                                                                        Dim sr As New System.IO.StreamReader(Replace(Replace(entryFive.FullName.ToString, "{", ""), "}", ""))
                                                                                         Dim str As String = sr.ReadToEnd()
                                                                                         sr.Close()
                                                                                         sr.Dispose()
-                                                                                        DoChanges(str, xxxxx.FullName.ToString)
+                                                                                        DoChanges(str, entryFive.FullName.ToString)
                                                                                         CurrentProcess += 1
                                                                                         Try
                                                                                             ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -621,15 +616,15 @@ Partial Public Class Form1
 
                                                                                 End Try
                                                                             Next
-                                                                        ElseIf xxxx.Extension = ".cs" Then
+                                                                        ElseIf entryFour.Extension = ".cs" Then
                                                                             ' At this level and the shallower ones, the file
                                                                             ' path is opened as it stands, without stripping
                                                                             ' braces.
-                                                                            Dim sr As New System.IO.StreamReader(xxxx.FullName.ToString)
+                                                                            Dim sr As New System.IO.StreamReader(entryFour.FullName.ToString)
                                                                             Dim str As String = sr.ReadToEnd()
                                                                             sr.Close()
                                                                             sr.Dispose()
-                                                                            DoChanges(str, xxxx.FullName.ToString)
+                                                                            DoChanges(str, entryFour.FullName.ToString)
                                                                             CurrentProcess += 1
                                                                             Try
                                                                                 ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -643,12 +638,12 @@ Partial Public Class Form1
                                                                     End Try
                                                                 Next
 
-                                                            ElseIf xxx.Extension = ".cs" Then
-                                                                Dim sr As New System.IO.StreamReader(xxx.FullName.ToString)
+                                                            ElseIf entryThree.Extension = ".cs" Then
+                                                                Dim sr As New System.IO.StreamReader(entryThree.FullName.ToString)
                                                                 Dim str As String = sr.ReadToEnd()
                                                                 sr.Close()
                                                                 sr.Dispose()
-                                                                DoChanges(str, xxx.FullName.ToString)
+                                                                DoChanges(str, entryThree.FullName.ToString)
                                                                 CurrentProcess += 1
                                                                 Try
                                                                     ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -663,12 +658,12 @@ Partial Public Class Form1
                                                 Else
                                                     Continue For
                                                 End If
-                                            ElseIf xx.Extension = ".cs" Then
-                                                Dim sr As New System.IO.StreamReader(xx.FullName.ToString)
+                                            ElseIf entryTwo.Extension = ".cs" Then
+                                                Dim sr As New System.IO.StreamReader(entryTwo.FullName.ToString)
                                                 Dim str As String = sr.ReadToEnd()
                                                 sr.Close()
                                                 sr.Dispose()
-                                                DoChanges(str, xx.FullName.ToString)
+                                                DoChanges(str, entryTwo.FullName.ToString)
                                                 CurrentProcess += 1
                                                 Try
                                                     ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -681,7 +676,7 @@ Partial Public Class Form1
                                         End Try
                                         ' Runs after each Mods child, whether it was walked,
                                         ' skipped or failed.
-                                        str_Error_CurrentDir = xx.FullName.ToString
+                                        str_Error_CurrentDir = entryTwo.FullName.ToString
                                     Next
 
                                 End If
@@ -706,12 +701,11 @@ Partial Public Class Form1
 
                     ' The check comes before the assignment, so the second pass runs once with
                     ' "UserCode" and then the loop ends.
-                    If strTmp = "UserCode" Then Exit Do
-                    strTmp = "UserCode"
+                    If strModsFolder = "UserCode" Then Exit Do
+                    strModsFolder = "UserCode"
                 Loop
 
-                ' Runs once, after both passes, with the path as typed rather than the
-                ' comma-replaced one.
+                ' Runs once, after both passes.
                 Initialize_EF(txtEcoServerPath.Text)
 
                 ' The walk runs on the UI thread, so the bar is forced to 100 and repainted before

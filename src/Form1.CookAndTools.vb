@@ -114,7 +114,7 @@ Partial Public Class Form1
         template = Replace(template, "{PROTEIN}", txtPROTEIN.Text)
         template = Replace(template, "{VITAMINS}", txtVITAMINS.Text)
         template = Replace(template, "{CALORIES}", txtCALORIES.Text)
-        ' The placeholder keeps any spaces in the file name, while the saved file name at 187 has
+        ' The placeholder keeps any spaces in the file name, while the saved file name below has
         ' them removed.
         template = Replace(template, "{FILENAME}", txtFILENAME.Text)
         template = Replace(template, "{LOCALIZERDESCRIPTION}", Chr(34) & txtLOCALIZERDESCRIPTION.Text & Chr(34))
@@ -123,7 +123,7 @@ Partial Public Class Form1
         template = Replace(template, "{WEIGHT}", txtWEIGHT.Text)
         template = Replace(template, "{SKILLLEVEL}", txtSKILLLEVEL.Text)
 
-        ' After the comma swap at 39 a decimal time such as "2,5" reads "2.5" and gets an "f"
+        ' After the comma swap at the top a decimal time such as "2,5" reads "2.5" and gets an "f"
         ' suffix, so the C# template receives the float literal 2.5f. A whole number like "3" is
         ' inserted unchanged.
         If txtCraftingTime.Text.Contains(".") Or txtCraftingTime.Text.Contains(",") Then template = Replace(template, "{CRAFTTIME}", (txtCraftingTime.Text & "f")) Else template = Replace(template, "{CRAFTTIME}", txtCraftingTime.Text)
@@ -267,8 +267,8 @@ Partial Public Class Form1
                     streamreader.Dispose()
                     ' Column 3 is set only when the file declares a class named after the file
                     ' plus "Item". For example, Bread.cs containing "class BreadItem" gives
-                    ' BreadItem. Other rows keep column 3 empty and are emitted as quoted names at
-                    ' 143.
+                    ' BreadItem. Other rows keep column 3 empty and are emitted as quoted names by
+                    ' btnCook_Click.
                     If content.Contains("class " & dbINGREDIENTS.Rows(dbINGREDIENTS.Rows.Count - 1).Cells(0).Value & "Item") Then
                         dbINGREDIENTS.Rows(dbINGREDIENTS.Rows.Count - 1).Cells(3).Value = dbINGREDIENTS.Rows(dbINGREDIENTS.Rows.Count - 1).Cells(0).Value & "Item"
                     End If
