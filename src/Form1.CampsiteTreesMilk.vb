@@ -324,14 +324,14 @@ namespace Eco.Mods.TechTree
 }"
             End If
         ElseIf ckMilkNo.Checked = True Then
-            Dim FxtString As String
-            FxtString = serverPathString
-            If FxtString.EndsWith("/") Or FxtString.EndsWith("\") Then
-                FxtString = serverPathString & "Mods\__core__\AutoGen\Food"
+            Dim coreFoodPath As String
+            coreFoodPath = serverPathString
+            If coreFoodPath.EndsWith("/") Or coreFoodPath.EndsWith("\") Then
+                coreFoodPath = serverPathString & "Mods\__core__\AutoGen\Food"
             Else
-                FxtString = serverPathString & "\Mods\__core__\AutoGen\Food"
+                coreFoodPath = serverPathString & "\Mods\__core__\AutoGen\Food"
             End If
-            Dim objReader As New StreamReader(FxtString & "\Milk.cs")
+            Dim objReader As New StreamReader(coreFoodPath & "\Milk.cs")
             fs = objReader.ReadToEnd()
             objReader.Close()
             objReader.Dispose()

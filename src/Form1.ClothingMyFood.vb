@@ -110,17 +110,17 @@ Partial Public Class Form1
             MessageBox.Show(ErrorMsg, "Found some Errors", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
 
-            Dim foundFiles As String = serverPathString
+            Dim clothingFolder As String = serverPathString
             ' Avoids a doubled separator, so "C:\Eco\" and "C:\Eco" both give
             ' "C:\Eco\Mods\__core__\AutoGen\Clothing".
-            If foundFiles.EndsWith("/") = True Or foundFiles.EndsWith("\") = True Then
-                foundFiles = serverPathString & "Mods\__core__\AutoGen\Clothing"
+            If clothingFolder.EndsWith("/") = True Or clothingFolder.EndsWith("\") = True Then
+                clothingFolder = serverPathString & "Mods\__core__\AutoGen\Clothing"
             Else
-                foundFiles = serverPathString & "\Mods\__core__\AutoGen\Clothing"
+                clothingFolder = serverPathString & "\Mods\__core__\AutoGen\Clothing"
             End If
             ' The UserCode copy of the folder is read when it exists, otherwise the core folder.
-            If System.IO.Directory.Exists(Replace(foundFiles, "__core__", "UserCode")) Then
-                foundFiles = Replace(foundFiles, "__core__", "UserCode")
+            If System.IO.Directory.Exists(Replace(clothingFolder, "__core__", "UserCode")) Then
+                clothingFolder = Replace(clothingFolder, "__core__", "UserCode")
             End If
 
             ' Asks only when the grid already has rows. No is the default button, so Enter keeps
@@ -132,7 +132,7 @@ Partial Public Class Form1
             End If
             dbClothing.Rows.Clear()
 
-            Dim folderAutoGen As New System.IO.DirectoryInfo(foundFiles)
+            Dim folderAutoGen As New System.IO.DirectoryInfo(clothingFolder)
             For Each tmpfileFound As System.IO.FileSystemInfo In folderAutoGen.EnumerateFileSystemInfos
                 ' Only entries whose full name ends in ".cs" become rows.
                 If tmpfileFound.FullName.EndsWith(".cs") = True Then
@@ -236,24 +236,24 @@ Partial Public Class Form1
                 MessageBox.Show(ErrorMsg, "Found some Errors", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
 
-                Dim foundFiles As String = serverPathString
-                If foundFiles.EndsWith("/") = True Or foundFiles.EndsWith("\") = True Then
+                Dim clothingFolder As String = serverPathString
+                If clothingFolder.EndsWith("/") = True Or clothingFolder.EndsWith("\") = True Then
                     ' Saving always writes into the UserCode folder, whichever folder the grid was
                     ' loaded from.
-                    foundFiles = serverPathString & "Mods\UserCode\AutoGen\Clothing"
+                    clothingFolder = serverPathString & "Mods\UserCode\AutoGen\Clothing"
                 Else
-                    foundFiles = serverPathString & "\Mods\UserCode\AutoGen\Clothing"
+                    clothingFolder = serverPathString & "\Mods\UserCode\AutoGen\Clothing"
                 End If
-                If System.IO.Directory.Exists(Replace(foundFiles, "__core__", "UserCode")) Then
-                    foundFiles = Replace(foundFiles, "__core__", "UserCode")
+                If System.IO.Directory.Exists(Replace(clothingFolder, "__core__", "UserCode")) Then
+                    clothingFolder = Replace(clothingFolder, "__core__", "UserCode")
                 End If
                 ProgressBar1.Value = 0
                 ProgressBar1.Visible = True
                 For x = 0 To dbClothing.Rows.Count - 1
                     ' Every row is written to "<name>.override.cs" in that folder. A row loaded
                     ' from the core folder has none yet, so its core file is copied there first.
-                    Dim tempFile As String = foundFiles & "\" & dbClothing.Rows(x).Cells(0).Value & ".override.cs"
-                    If Not System.IO.File.Exists(tempFile) Then System.IO.Directory.CreateDirectory(foundFiles) : System.IO.File.Copy(Replace(Replace(tempFile, ".override.cs", ".cs"), "UserCode", "__core__"), tempFile)
+                    Dim tempFile As String = clothingFolder & "\" & dbClothing.Rows(x).Cells(0).Value & ".override.cs"
+                    If Not System.IO.File.Exists(tempFile) Then System.IO.Directory.CreateDirectory(clothingFolder) : System.IO.File.Copy(Replace(Replace(tempFile, ".override.cs", ".cs"), "UserCode", "__core__"), tempFile)
                     Dim clothing_file As New StreamReader(tempFile)
                     Dim clothing_file_body As String
                     clothing_file_body = clothing_file.ReadToEnd()

@@ -318,17 +318,17 @@ ReStart:
             ' This parse depends on exact indentation: four spaces before the method signature,
             ' twelve before each entry, and eight before the closing "};". A file laid out any
             ' other way yields no entries.
-            For Each legne As String In System.IO.File.ReadLines(_MainPath2)
-                If legne.StartsWith("    public static Dictionary<Type, int> GetDefaultCampsiteInventory()") Then
+            For Each line As String In System.IO.File.ReadLines(_MainPath2)
+                If line.StartsWith("    public static Dictionary<Type, int> GetDefaultCampsiteInventory()") Then
                     _iCaught = True
                 End If
 
                 If _iCaught = True Then
-                    If legne.StartsWith("            { typeof") Then
+                    If line.StartsWith("            { typeof") Then
                         ' This turns "            { typeof(XItem), 5 }," into "XItem;5;". An entry
                         ' with no trailing comma ends in "}", which becomes ";" as well.
-                        _CampSite.Add(Replace(Replace(Replace(Replace(Replace(legne, "            { typeof(", ""), "), ", ";"), "},", ";"), "}", ";"), " ", ""))
-                    ElseIf legne = "        };" Then
+                        _CampSite.Add(Replace(Replace(Replace(Replace(Replace(line, "            { typeof(", ""), "), ", ";"), "},", ";"), "}", ";"), " ", ""))
+                    ElseIf line = "        };" Then
                         ' Reading stops at the first "        };" after the method header. If that
                         ' line never appears, the rest of the file is scanned and every later "{
                         ' typeof" line is taken as well.

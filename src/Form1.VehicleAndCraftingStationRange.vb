@@ -16,10 +16,10 @@ Partial Public Class Form1
         If IO.File.Exists(Replace(Replace(fileP, ".cs", ".override.cs"), "__core__", "UserCode")) Then
             fileP = Replace(Replace(fileP, ".cs", ".override.cs"), "__core__", "UserCode")
 
-            Dim test As New StreamReader(Replace(Replace(fileP, "{", ""), "}", ""))
-            fs = test.ReadToEnd()
-            test.Close()
-            test.Dispose()
+            Dim reader As New StreamReader(Replace(Replace(fileP, "{", ""), "}", ""))
+            fs = reader.ReadToEnd()
+            reader.Close()
+            reader.Dispose()
         End If
 
         ' This snapshot is taken after the override is loaded, so the change test at the end
@@ -195,10 +195,10 @@ Partial Public Class Form1
 
         ' The UserCode directory tree may not exist yet for a first override, and StreamWriter
         ' needs it.
-        Dim Pathh As String = System.IO.Path.GetDirectoryName(fileP)
+        Dim dirPath As String = System.IO.Path.GetDirectoryName(fileP)
         Try
-            If Not System.IO.Directory.Exists(Pathh) Then
-                System.IO.Directory.CreateDirectory(Pathh)
+            If Not System.IO.Directory.Exists(dirPath) Then
+                System.IO.Directory.CreateDirectory(dirPath)
             End If
         Catch ex As Exception
         End Try

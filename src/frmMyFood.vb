@@ -7,11 +7,11 @@ Public Class frmMyFood
         ' path that the delete steps use.
         Dim DirInfo As New DirectoryInfo(Form1.serverPathString + "\Mods\UserCode\AutoGen\Food")
 
-        For Each Files As System.IO.FileSystemInfo In DirInfo.EnumerateFileSystemInfos()
-            If Files.Name.Contains(".my.") Then
+        For Each foodFile As System.IO.FileSystemInfo In DirInfo.EnumerateFileSystemInfos()
+            If foodFile.Name.Contains(".my.") Then
                 DataGridView1.Rows.Add()
-                DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(0).Value = Files.Name
-                DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(1).Value = Files.FullName
+                DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(0).Value = foodFile.Name
+                DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(1).Value = foodFile.FullName
             End If
         Next
 
