@@ -79,7 +79,7 @@ Partial Public Class Form1
                 Catch ex As Exception
                 End Try
                 If fs <> oldFs Then
-                    Dim bWriter As New System.IO.StreamWriter(fileP) : bWriter.Write(fs) : bWriter.Close() : bWriter.Close() : bWriter.Close() : bWriter.Dispose()
+                    Dim bWriter As New System.IO.StreamWriter(fileP) : bWriter.Write(fs) : bWriter.Close() : bWriter.Dispose()
                 End If
             End If
         End If
@@ -248,7 +248,7 @@ Partial Public Class Form1
         Catch ex As Exception
         End Try
         If fs <> oldFs Then
-            Dim bWriter As New System.IO.StreamWriter(fileP) : bWriter.Write(fs) : bWriter.Close() : bWriter.Close() : bWriter.Close() : bWriter.Dispose()
+            Dim bWriter As New System.IO.StreamWriter(fileP) : bWriter.Write(fs) : bWriter.Close() : bWriter.Dispose()
         End If
     End Sub
 #End Region
@@ -350,7 +350,7 @@ namespace Eco.Mods.TechTree
                 End If
             Catch ex As Exception
             End Try
-            Dim bWriter As New System.IO.StreamWriter(strLocation & "\Milk.override.cs") : bWriter.Write(fs) : bWriter.Close() : bWriter.Close() : bWriter.Close() : bWriter.Dispose()
+            Dim bWriter As New System.IO.StreamWriter(strLocation & "\Milk.override.cs") : bWriter.Write(fs) : bWriter.Close() : bWriter.Dispose()
         End If
 
     End Sub

@@ -328,8 +328,6 @@ Partial Public Class Form1
                     Dim sw As New StreamWriter(tempFile)
                     sw.Write(clothing_file_body)
                     sw.Close()
-                    sw.Close()
-                    sw.Close()
                     sw.Dispose()
                     Try
                         ' Percent of rows done. After the second of three rows, 2 * 100 / 3 =

@@ -629,8 +629,6 @@ Partial Public Class Form1
                 Dim objWrite As New System.IO.StreamWriter(fileP)
                 objWrite.Write(fs)
                 objWrite.Close()
-                objWrite.Close()
-                objWrite.Close()
                 objWrite.Dispose()
             End If
             ' The follow-on steps get the core .cs path back, together with the edited text rather
@@ -657,8 +655,6 @@ Partial Public Class Form1
             If fs <> dOrig Then
                 Dim objWrite As New System.IO.StreamWriter(fileP)
                 objWrite.Write(fs)
-                objWrite.Close()
-                objWrite.Close()
                 objWrite.Close()
                 objWrite.Dispose()
             End If

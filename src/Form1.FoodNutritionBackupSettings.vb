@@ -217,8 +217,6 @@ Partial Public Class Form1
                 Dim writer As StreamWriter = New StreamWriter(put_to_mod_path)
                 writer.Write(myContent_modded)
                 writer.Close()
-                writer.Close()
-                writer.Close()
                 writer.Dispose()
                 Try
                     ' Percent of rows done, converted to the bar's Integer value. Example with

@@ -161,7 +161,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Form1_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         Dim arguments() As String = Environment.GetCommandLineArgs
-        Dim strArguments As String = ""
 
         ' Options run in the order given, so a later option can override what an earlier one
         ' loaded. Element 0 is the program path, which matches no option and falls through.

@@ -109,8 +109,6 @@ Partial Public Class Form1
     ''' plus the one line after the closing marker.
     ''' </summary>
     Private Function ModifyShovel(ByVal fs As String, ByVal BigEnabled As Boolean) As String
-        Dim Result As String = ""
-
         ' These TextBoxes are used only to split fs into lines and to build the result. They are
         ' never shown.
         Dim temp As New TextBox
@@ -286,12 +284,7 @@ Partial Public Class Form1
             End If
         End If
 
-
-
-
-        Result = fs
-
-        Return Result
+        Return fs
     End Function
 
 

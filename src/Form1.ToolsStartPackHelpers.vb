@@ -73,15 +73,11 @@ Partial Public Class Form1
                     ' form, nothing matches and the file is written back unchanged.
                     _getText = Replace(_getText, "DurabilityMax / " & _OrginalValue & "f", "DurabilityMax / " & dbTools.Rows(i).Cells(1).Value & "f")
 
-                    Dim FILE_NAME As String = _OverridePath
-
                     ' This overwrites the override file in full.
-                    Dim objWriter2 As New System.IO.StreamWriter(FILE_NAME)
+                    Dim objWriter2 As New System.IO.StreamWriter(_OverridePath)
 
                     objWriter2.Write(_getText)
 
-                    objWriter2.Close()
-                    objWriter2.Close()
                     objWriter2.Close()
                     objWriter2.Dispose()
 

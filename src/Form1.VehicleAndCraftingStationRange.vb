@@ -209,8 +209,6 @@ Partial Public Class Form1
             Dim writer As New System.IO.StreamWriter(fileP) 'All write
             writer.Write(fs)
             writer.Close()
-            writer.Close()
-            writer.Close()
             writer.Dispose()
         End If
     End Sub

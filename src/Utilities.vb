@@ -4,9 +4,7 @@ Public Class Utilities
     ''' example, "a;;b;" gives "a", " ", "b".
     ''' </summary>
     Public Function Split_Array(txt As String) As Object
-        Dim array1 As New ArrayList
         Dim ORArray As New ArrayList
-        array1.Clear()
         ORArray.Clear()
         Dim inputText As String = txt
         Do
