@@ -128,7 +128,7 @@ Partial Public Class Form1
             End If
         End If
 
-        If ckCarts_WoosCart.Checked = True Then
+        If ckCarts_WoodCart.Checked = True Then
             If Not IsNumeric(txtSlotsWoodCart.Text) Then
                 If msgString = "" Then
                     msgString = "Slots for Wood Cart is not Numeric"
@@ -197,8 +197,8 @@ Partial Public Class Form1
             End If
         End If
 
-        If ckMaxTreeDerbis.Checked = True Then
-            If Not IsNumeric(txtMaxTreeDerbis.Text) Then
+        If ckMaxTreeDebris.Checked = True Then
+            If Not IsNumeric(txtMaxTreeDebris.Text) Then
                 If msgString = "" Then
                     msgString = "Max Tree Derbis is not Numeric"
                 Else

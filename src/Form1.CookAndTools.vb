@@ -26,7 +26,7 @@ Partial Public Class Form1
         If Not Replace(txtDISCRIPTION.Text, " ", "") <> "" Then
             If toThrow = "" Then toThrow = "Description cannot be empty" Else toThrow &= vbNewLine & "Description cannot be empty"
         End If
-        If Not Replace(txtCRABS.Text, " ", "") <> "" Then
+        If Not Replace(txtCARBS.Text, " ", "") <> "" Then
             If toThrow = "" Then toThrow = "Crabs cannot be empty" Else toThrow &= vbNewLine & "Crabs cannot be empty"
         End If
         If Not Replace(txtFAT.Text, " ", "") <> "" Then
@@ -109,7 +109,7 @@ Partial Public Class Form1
         template = Replace(template, "{DISPLAYNAME}", Chr(34) & txtDISPLAYNAME.Text & Chr(34))
         template = Replace(template, "{TAG}", Chr(34) & txtTAG.Text & Chr(34))
         template = Replace(template, "{DISCRIPTION}", Chr(34) & txtDISCRIPTION.Text & Chr(34))
-        template = Replace(template, "{CRABS}", txtCRABS.Text)
+        template = Replace(template, "{CRABS}", txtCARBS.Text)
         template = Replace(template, "{FAT}", txtFAT.Text)
         template = Replace(template, "{PROTEIN}", txtPROTEIN.Text)
         template = Replace(template, "{VITAMINS}", txtVITAMINS.Text)

@@ -57,7 +57,7 @@ Partial Class Form1
     Friend WithEvents ckCarts_Truck As System.Windows.Forms.CheckBox
     Friend WithEvents ckCarts_SteamTruck As System.Windows.Forms.CheckBox
     Friend WithEvents ckCarts_PoweredCart As System.Windows.Forms.CheckBox
-    Friend WithEvents ckCarts_WoosCart As System.Windows.Forms.CheckBox
+    Friend WithEvents ckCarts_WoodCart As System.Windows.Forms.CheckBox
     Friend WithEvents ckCarts_SmallWood As System.Windows.Forms.CheckBox
     Friend WithEvents ckCarts_Maximum As System.Windows.Forms.CheckBox
     Friend WithEvents btnCheckAllCarts As System.Windows.Forms.Button

@@ -153,7 +153,7 @@ Partial Public Class Form1
 
                 ElseIf fileP.EndsWith("WoodCart.cs") Or Path.GetFileName(fileP).StartsWith("WoodCart") Then
 
-                    If ckCarts_WoosCart.Checked Then
+                    If ckCarts_WoodCart.Checked Then
                         If ckWeightIndependently.Checked Then
                             fs = Replace(fs, "this.GetComponent<PublicStorageComponent>().Initialize(" & valueStorage2, "this.GetComponent<PublicStorageComponent>().Initialize(" & txtSlotsWoodCart.Text & ", " & txtWeightWoodCart.Text & ")")
                         Else
@@ -366,11 +366,11 @@ Partial Public Class Form1
         End If
 
         If fileP.EndsWith("TreeObject.cs") Or fileP.EndsWith("TreeObject.override.cs") Then
-            If ckMaxTreeDerbis.Checked Then
+            If ckMaxTreeDebris.Checked Then
                 ' ' = ' is stripped here because both the match and the replacement add it back.
                 Dim valX As String = Replace(GetValueGrow(fs, "MaxTreeDebris"), " = ", "")
                 If valX <> "" Then
-                    fs = Replace(fs, "MaxTreeDebris = " & valX & ";", "MaxTreeDebris = " & txtMaxTreeDerbis.Text & ";")
+                    fs = Replace(fs, "MaxTreeDebris = " & valX & ";", "MaxTreeDebris = " & txtMaxTreeDebris.Text & ";")
                 End If
             End If
         End If

@@ -348,7 +348,7 @@ Partial Public Class Form1
                 writer.WriteLine(txtRangeWoodCart.Text)
                 writer.WriteLine(txtRangeCraftingStations.Text)
                 Try
-                    writer.WriteLine(txtMaxTreeDerbis.Text)
+                    writer.WriteLine(txtMaxTreeDebris.Text)
                     writer.WriteLine(ckWeightIndependently.Checked)
                     writer.WriteLine(txtWeightSmallWoodCart.Text)
                     writer.WriteLine(txtWeightWoodCart.Text)

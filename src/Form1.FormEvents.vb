@@ -106,7 +106,7 @@ Partial Public Class Form1
         txtSiloRange.Text = "12"
         txtIceBoxSlots.Text = "8"
         txtSlotsCampsite.Text = "10"
-        txtMaxTreeDerbis.Text = "20"
+        txtMaxTreeDebris.Text = "20"
         rbSiloRestrDisable.Checked = False
         rbSiloRestrEnable.Checked = True
         rbMineChunksDisable.Checked = True
@@ -116,7 +116,7 @@ Partial Public Class Form1
         ckCarts_SmallWood.Checked = False
         ckCarts_SteamTruck.Checked = False
         ckCarts_Truck.Checked = False
-        ckCarts_WoosCart.Checked = False
+        ckCarts_WoodCart.Checked = False
         rbDisableBigShovel.Checked = True
         txtWeightSmallWoodCart.Clear()
         txtWeightWoodCart.Clear()
@@ -139,7 +139,7 @@ Partial Public Class Form1
         txtDISPLAYNAME.Text = "Iron Pie"
         txtTAG.Text = "My Whole New Food Collection"
         txtDISCRIPTION.Text = "An Iron Pie for only tough players. Eat wisely."
-        txtCRABS.Text = "50"
+        txtCARBS.Text = "50"
         txtFAT.Text = "50"
         txtPROTEIN.Text = "200"
         txtVITAMINS.Text = "0"

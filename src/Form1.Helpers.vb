@@ -412,7 +412,7 @@ Partial Public Class Form1
             End Try
             'extened stuff V10.12
             Try
-                txtMaxTreeDerbis.Text = ReadEcoServerConfig.ReadLine
+                txtMaxTreeDebris.Text = ReadEcoServerConfig.ReadLine
                 ckWeightIndependently.Checked = ReadEcoServerConfig.ReadLine
                 txtWeightSmallWoodCart.Text = ReadEcoServerConfig.ReadLine
                 txtWeightWoodCart.Text = ReadEcoServerConfig.ReadLine

@@ -98,7 +98,7 @@ Partial Public Class Form1
         ckCarts_SmallWood.Checked = True
         ckCarts_SteamTruck.Checked = True
         ckCarts_Truck.Checked = True
-        ckCarts_WoosCart.Checked = True
+        ckCarts_WoodCart.Checked = True
     End Sub
 
     Private Sub btnLoadAllItems_Click(sender As Object, e As EventArgs) Handles btnLoadAllItems.Click

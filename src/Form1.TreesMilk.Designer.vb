@@ -10,9 +10,9 @@ Partial Class Form1
     Friend WithEvents GroupBox21 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox23 As System.Windows.Forms.GroupBox
-    Friend WithEvents txtMaxTreeDerbis As System.Windows.Forms.TextBox
+    Friend WithEvents txtMaxTreeDebris As System.Windows.Forms.TextBox
     Friend WithEvents Label99 As System.Windows.Forms.Label
-    Friend WithEvents ckMaxTreeDerbis As System.Windows.Forms.CheckBox
+    Friend WithEvents ckMaxTreeDebris As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox22 As System.Windows.Forms.GroupBox
     Friend WithEvents ckMilkNo As System.Windows.Forms.CheckBox
     Friend WithEvents ckMilkYes As System.Windows.Forms.CheckBox

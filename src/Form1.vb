@@ -86,7 +86,7 @@ Partial Public Class Form1
 		Me.txtSlotsWoodCart = New System.Windows.Forms.TextBox()
 		Me.Label103 = New System.Windows.Forms.Label()
 		Me.txtWeightWoodCart = New System.Windows.Forms.TextBox()
-		Me.ckCarts_WoosCart = New System.Windows.Forms.CheckBox()
+		Me.ckCarts_WoodCart = New System.Windows.Forms.CheckBox()
 		Me.Label6 = New System.Windows.Forms.Label()
 		Me.txtSlotsPoweredCart = New System.Windows.Forms.TextBox()
 		Me.Label102 = New System.Windows.Forms.Label()
@@ -230,7 +230,7 @@ Partial Public Class Form1
 		Me.Label46 = New System.Windows.Forms.Label()
 		Me.txtDISCRIPTION = New System.Windows.Forms.TextBox()
 		Me.Label48 = New System.Windows.Forms.Label()
-		Me.txtCRABS = New System.Windows.Forms.TextBox()
+		Me.txtCARBS = New System.Windows.Forms.TextBox()
 		Me.Label49 = New System.Windows.Forms.Label()
 		Me.txtFAT = New System.Windows.Forms.TextBox()
 		Me.Label50 = New System.Windows.Forms.Label()
@@ -293,8 +293,8 @@ Partial Public Class Form1
 		Me.Label105 = New System.Windows.Forms.Label()
 		Me.GroupBox23 = New System.Windows.Forms.GroupBox()
 		Me.Label99 = New System.Windows.Forms.Label()
-		Me.txtMaxTreeDerbis = New System.Windows.Forms.TextBox()
-		Me.ckMaxTreeDerbis = New System.Windows.Forms.CheckBox()
+		Me.txtMaxTreeDebris = New System.Windows.Forms.TextBox()
+		Me.ckMaxTreeDebris = New System.Windows.Forms.CheckBox()
 		Me.GroupBox20 = New System.Windows.Forms.GroupBox()
 		Me.ckTreeDebris = New System.Windows.Forms.CheckBox()
 		Me.Label107 = New System.Windows.Forms.Label()
@@ -1149,7 +1149,7 @@ Partial Public Class Form1
 		Me.GroupBox1.Controls.Add(Me.Label102)
 		Me.GroupBox1.Controls.Add(Me.txtSlotsPoweredCart)
 		Me.GroupBox1.Controls.Add(Me.Label6)
-		Me.GroupBox1.Controls.Add(Me.ckCarts_WoosCart)
+		Me.GroupBox1.Controls.Add(Me.ckCarts_WoodCart)
 		Me.GroupBox1.Controls.Add(Me.txtWeightWoodCart)
 		Me.GroupBox1.Controls.Add(Me.Label103)
 		Me.GroupBox1.Controls.Add(Me.txtSlotsWoodCart)
@@ -1260,15 +1260,15 @@ Partial Public Class Form1
 		Me.txtWeightWoodCart.Size = New System.Drawing.Size(90, 20)
 		Me.txtWeightWoodCart.TabIndex = 10
 		'
-		'ckCarts_WoosCart
+		'ckCarts_WoodCart
 		'
-		Me.ckCarts_WoosCart.AutoSize = True
-		Me.ckCarts_WoosCart.Location = New System.Drawing.Point(350, 62)
-		Me.ckCarts_WoosCart.Name = "ckCarts_WoosCart"
-		Me.ckCarts_WoosCart.Size = New System.Drawing.Size(86, 17)
-		Me.ckCarts_WoosCart.TabIndex = 11
-		Me.ckCarts_WoosCart.Text = "Apply slots"
-		Me.ckCarts_WoosCart.UseVisualStyleBackColor = True
+		Me.ckCarts_WoodCart.AutoSize = True
+		Me.ckCarts_WoodCart.Location = New System.Drawing.Point(350, 62)
+		Me.ckCarts_WoodCart.Name = "ckCarts_WoodCart"
+		Me.ckCarts_WoodCart.Size = New System.Drawing.Size(86, 17)
+		Me.ckCarts_WoodCart.TabIndex = 11
+		Me.ckCarts_WoodCart.Text = "Apply slots"
+		Me.ckCarts_WoodCart.UseVisualStyleBackColor = True
 		'
 		'Label6
 		'
@@ -2500,7 +2500,7 @@ Partial Public Class Form1
 		Me.Panel1.Controls.Add(Me.Label50)
 		Me.Panel1.Controls.Add(Me.txtFAT)
 		Me.Panel1.Controls.Add(Me.Label49)
-		Me.Panel1.Controls.Add(Me.txtCRABS)
+		Me.Panel1.Controls.Add(Me.txtCARBS)
 		Me.Panel1.Controls.Add(Me.Label48)
 		Me.Panel1.Controls.Add(Me.txtDISCRIPTION)
 		Me.Panel1.Controls.Add(Me.Label46)
@@ -2588,12 +2588,12 @@ Partial Public Class Form1
 		Me.Label48.TabIndex = 8
 		Me.Label48.Text = "Carbs:"
 		'
-		'txtCRABS
+		'txtCARBS
 		'
-		Me.txtCRABS.Location = New System.Drawing.Point(130, 113)
-		Me.txtCRABS.Name = "txtCRABS"
-		Me.txtCRABS.Size = New System.Drawing.Size(160, 20)
-		Me.txtCRABS.TabIndex = 9
+		Me.txtCARBS.Location = New System.Drawing.Point(130, 113)
+		Me.txtCARBS.Name = "txtCARBS"
+		Me.txtCARBS.Size = New System.Drawing.Size(160, 20)
+		Me.txtCARBS.TabIndex = 9
 		'
 		'Label49
 		'
@@ -3137,8 +3137,8 @@ Partial Public Class Form1
 		'
 		'GroupBox23
 		'
-		Me.GroupBox23.Controls.Add(Me.ckMaxTreeDerbis)
-		Me.GroupBox23.Controls.Add(Me.txtMaxTreeDerbis)
+		Me.GroupBox23.Controls.Add(Me.ckMaxTreeDebris)
+		Me.GroupBox23.Controls.Add(Me.txtMaxTreeDebris)
 		Me.GroupBox23.Controls.Add(Me.Label99)
 		Me.GroupBox23.Location = New System.Drawing.Point(8, 38)
 		Me.GroupBox23.Name = "GroupBox23"
@@ -3156,22 +3156,22 @@ Partial Public Class Form1
 		Me.Label99.TabIndex = 0
 		Me.Label99.Text = "Max Debris:"
 		'
-		'txtMaxTreeDerbis
+		'txtMaxTreeDebris
 		'
-		Me.txtMaxTreeDerbis.Location = New System.Drawing.Point(90, 19)
-		Me.txtMaxTreeDerbis.Name = "txtMaxTreeDerbis"
-		Me.txtMaxTreeDerbis.Size = New System.Drawing.Size(60, 20)
-		Me.txtMaxTreeDerbis.TabIndex = 1
+		Me.txtMaxTreeDebris.Location = New System.Drawing.Point(90, 19)
+		Me.txtMaxTreeDebris.Name = "txtMaxTreeDebris"
+		Me.txtMaxTreeDebris.Size = New System.Drawing.Size(60, 20)
+		Me.txtMaxTreeDebris.TabIndex = 1
 		'
-		'ckMaxTreeDerbis
+		'ckMaxTreeDebris
 		'
-		Me.ckMaxTreeDerbis.AutoSize = True
-		Me.ckMaxTreeDerbis.Location = New System.Drawing.Point(160, 20)
-		Me.ckMaxTreeDerbis.Name = "ckMaxTreeDerbis"
-		Me.ckMaxTreeDerbis.Size = New System.Drawing.Size(50, 17)
-		Me.ckMaxTreeDerbis.TabIndex = 2
-		Me.ckMaxTreeDerbis.Text = "Apply"
-		Me.ckMaxTreeDerbis.UseVisualStyleBackColor = True
+		Me.ckMaxTreeDebris.AutoSize = True
+		Me.ckMaxTreeDebris.Location = New System.Drawing.Point(160, 20)
+		Me.ckMaxTreeDebris.Name = "ckMaxTreeDebris"
+		Me.ckMaxTreeDebris.Size = New System.Drawing.Size(50, 17)
+		Me.ckMaxTreeDebris.TabIndex = 2
+		Me.ckMaxTreeDebris.Text = "Apply"
+		Me.ckMaxTreeDebris.UseVisualStyleBackColor = True
 		'
 		'GroupBox20
 		'
@@ -3967,7 +3967,7 @@ Partial Public Class Form1
 	Friend WithEvents Label50 As System.Windows.Forms.Label
 	Friend WithEvents txtFAT As System.Windows.Forms.TextBox
 	Friend WithEvents Label49 As System.Windows.Forms.Label
-	Friend WithEvents txtCRABS As System.Windows.Forms.TextBox
+	Friend WithEvents txtCARBS As System.Windows.Forms.TextBox
 	Friend WithEvents Label48 As System.Windows.Forms.Label
 	Friend WithEvents txtDISCRIPTION As System.Windows.Forms.TextBox
 	Friend WithEvents Label46 As System.Windows.Forms.Label

@@ -13,15 +13,15 @@ Public Class ApplyTests
         Dim f = Start()
         For Each ck In {f.ckApplyStorageStackSize, f.ckApplyBackpack, f.ckApplyStorage, f.ckApplySilos, f.ckApplyDefaultStockpileSlots,
                         f.ckApplyAirPolution, f.ckSkidSteer, f.ckExcavator, f.ckSteamTractor, f.ckGeneralItemBlockWeight, f.ckApplyGrowRate,
-                        f.ckMaxTreeDerbis, f.ckSiloRestr, f.ckLargeBlock, f.ckApplyStockpileRange, f.ckApplySiloRange, f.ckApplyStorageBoxRange,
+                        f.ckMaxTreeDebris, f.ckSiloRestr, f.ckLargeBlock, f.ckApplyStockpileRange, f.ckApplySiloRange, f.ckApplyStorageBoxRange,
                         f.ckMineChunks, f.ckMineClick, f.ckBigShovel, f.ckVehicleRange, f.ckRangeCraftingStations, f.ckTreeDebris, f.ckTreeStumps,
-                        f.ckTreePickup, f.ckCarts_Maximum, f.ckCarts_SmallWood, f.ckCarts_WoosCart, f.ckCarts_PoweredCart, f.ckCarts_SteamTruck, f.ckCarts_Truck}
+                        f.ckTreePickup, f.ckCarts_Maximum, f.ckCarts_SmallWood, f.ckCarts_WoodCart, f.ckCarts_PoweredCart, f.ckCarts_SteamTruck, f.ckCarts_Truck}
             ck.Checked = True
         Next
         f.txtStorageStackSize.Text = "300" : f.txtWeighBackpack.Text = "77777" : f.txtStorageBoxSlots.Text = "40"
         f.txtPoweredStorageSilo.Text = "150" : f.txtDefaultStockpileSlots.Text = "30" : f.txtAirPolutionValue.Text = "0,3"
         f.txtSlotsSkidSteer.Text = "6" : f.txtSlotsExcavator.Text = "8" : f.txtSlotsSteamTractor.Text = "16"
-        f.txtGeneralItemBlockWeight.Text = "2" : f.txtGrowRate.Text = "0.5" : f.txtMaxTreeDerbis.Text = "40"
+        f.txtGeneralItemBlockWeight.Text = "2" : f.txtGrowRate.Text = "0.5" : f.txtMaxTreeDebris.Text = "40"
         f.rbNumberHeightLimit.Checked = True : f.txtHeightLimitNumber.Text = "3"
         f.rbSiloRestrDisable.Checked = True : f.rbDisableLargeBlock.Checked = True : f.rbTailingsDisable.Checked = True
         f.txtStockpileRange.Text = "12" : f.txtSiloRange.Text = "14" : f.txtStorageBoxRange.Text = "6"
@@ -166,7 +166,7 @@ Public Class ApplyTests
     <Fact>
     Public Sub Carts_EachTakesOnlyItsOwnValues()
         Dim f = Start()
-        f.ckCarts_WoosCart.Checked = True : f.ckCarts_Truck.Checked = True : f.ckWeightIndependently.Checked = True
+        f.ckCarts_WoodCart.Checked = True : f.ckCarts_Truck.Checked = True : f.ckWeightIndependently.Checked = True
         f.txtSlotsWoodCart.Text = "13" : f.txtWeightWoodCart.Text = "7000" : f.txtSlotsTruck.Text = "37" : f.txtWeightTruck.Text = "9000"
         f.ckVehicleRange.Checked = True : f.txtRangeWoodCart.Text = "3" : f.txtRangeTruck.Text = "6"
         Click(f.Button1)

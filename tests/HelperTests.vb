@@ -18,7 +18,7 @@ Public Class HelperTests
     Public Sub FormHelpers_SwitchTheBoxesTheyBelongTo()
         Dim f = Start()
         Click(f.btnCheckAllCarts)
-        Assert.All({f.ckCarts_Maximum, f.ckCarts_PoweredCart, f.ckCarts_SmallWood, f.ckCarts_SteamTruck, f.ckCarts_Truck, f.ckCarts_WoosCart},
+        Assert.All({f.ckCarts_Maximum, f.ckCarts_PoweredCart, f.ckCarts_SmallWood, f.ckCarts_SteamTruck, f.ckCarts_Truck, f.ckCarts_WoodCart},
                    Sub(c) Assert.True(c.Checked))
 
         f.ckWeightIndependently.Checked = True
