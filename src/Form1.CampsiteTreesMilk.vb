@@ -7,7 +7,7 @@ Imports Microsoft.Win32
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "Campsite Advanced Healing"
+#Region "Campsite Inventory"
     Private Sub DoChangesCampsite(ByVal fs As String, ByVal fileP As String)
         If System.IO.File.Exists(Replace(Replace(fileP, ".cs", ".override.cs"), "__core__", "UserCode")) Then
             fileP = Replace(Replace(fileP, ".cs", ".override.cs"), "__core__", "UserCode")
@@ -354,10 +354,6 @@ namespace Eco.Mods.TechTree
         End If
 
     End Sub
-
-#End Region
-
-#Region "Form1 Designer"
 
 #End Region
 

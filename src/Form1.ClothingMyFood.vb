@@ -3,9 +3,7 @@ Imports System.IO
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
-#Region "Food Menu/ Cleanup Preperation"
+#Region "Player Start Pack Sums"
     ''' <summary>
     ''' Counts the selected rows across the seven grids and shows the total.
     ''' </summary>
@@ -358,7 +356,7 @@ Partial Public Class Form1
     End Sub
 #End Region
 
-#Region "Food & WasteAmount"
+#Region "My Food"
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim ErrorMsg As String = ""
 

@@ -106,9 +106,9 @@ Partial Public Class Form1
 
         ' Text fields are wrapped in double quotes because they become C# string literals. Numeric
         ' fields go in raw, so they must already be valid C# literals.
-        template = Replace(template, "{DISPLAYNAME}", Chr(34) & txtDISPLAYNAME.Text & Chr(34))
-        template = Replace(template, "{TAG}", Chr(34) & txtTAG.Text & Chr(34))
-        template = Replace(template, "{DISCRIPTION}", Chr(34) & txtDISCRIPTION.Text & Chr(34))
+        template = Replace(template, "{DISPLAYNAME}", ControlChars.Quote & txtDISPLAYNAME.Text & ControlChars.Quote)
+        template = Replace(template, "{TAG}", ControlChars.Quote & txtTAG.Text & ControlChars.Quote)
+        template = Replace(template, "{DISCRIPTION}", ControlChars.Quote & txtDISCRIPTION.Text & ControlChars.Quote)
         template = Replace(template, "{CRABS}", txtCARBS.Text)
         template = Replace(template, "{FAT}", txtFAT.Text)
         template = Replace(template, "{PROTEIN}", txtPROTEIN.Text)
@@ -117,7 +117,7 @@ Partial Public Class Form1
         ' The placeholder keeps any spaces in the file name, while the saved file name below has
         ' them removed.
         template = Replace(template, "{FILENAME}", txtFILENAME.Text)
-        template = Replace(template, "{LOCALIZERDESCRIPTION}", Chr(34) & txtLOCALIZERDESCRIPTION.Text & Chr(34))
+        template = Replace(template, "{LOCALIZERDESCRIPTION}", ControlChars.Quote & txtLOCALIZERDESCRIPTION.Text & ControlChars.Quote)
         template = Replace(template, "{OUTPUT}", txtOUTPUT.Text)
         template = Replace(template, "{CREATELABORCALORIES}", txtCREATELABORCALORIES.Text)
         template = Replace(template, "{WEIGHT}", txtWEIGHT.Text)
@@ -135,7 +135,7 @@ Partial Public Class Form1
                 Dim _typeOf As String = "typeof(" & dbINGREDIENTS.Rows(i).Cells(3).Value & ")"
                 ' Rows without a class name in column 3 emit the tag name as a quoted string
                 ' instead of typeof(). For example, "Wood in General" becomes "Wood" in quotes.
-                If _typeOf = "typeof()" Then _typeOf = Chr(34) & Replace(dbINGREDIENTS.Rows(i).Cells(0).Value, " in General", "") & Chr(34)
+                If _typeOf = "typeof()" Then _typeOf = ControlChars.Quote & Replace(dbINGREDIENTS.Rows(i).Cells(0).Value, " in General", "") & ControlChars.Quote
                 If txtTypeOf.Text = "Campfire" Then
                     If _ingredientsCode = "" Then
                         ' The first element has no leading line break. Later ones start on a new

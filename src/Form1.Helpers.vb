@@ -672,7 +672,7 @@ Partial Public Class Form1
 
         ' Prepare the values.
         Dim input As String = SearchString
-        Dim startString As String = FunctionName & Chr(13) & Chr(10) & "        {"
+        Dim startString As String = FunctionName & vbCrLf & "        {"
         Dim stopString As String = "}"
 
         ' Get index of start string.
@@ -765,7 +765,7 @@ Partial Public Class Form1
 
         ' Prepare the values.
         Dim input As String = SearchString
-        Dim startString As String = FunctionName & Chr(13) & Chr(10) & "    {"
+        Dim startString As String = FunctionName & vbCrLf & "    {"
         Dim stopString As String = "};"
 
         ' Get index of start string.
@@ -798,8 +798,8 @@ Partial Public Class Form1
 
         ' Prepare the values.
         Dim input As String = SearchString
-        Dim startString As String = FunctionName & Chr(13) & Chr(10) & "        {"
-        Dim stopString As String = "return base.OnActLeft(context);" & Chr(13) & Chr(10) & "        }"
+        Dim startString As String = FunctionName & vbCrLf & "        {"
+        Dim stopString As String = "return base.OnActLeft(context);" & vbCrLf & "        }"
 
         ' Get index of start string.
         Dim startIndex As Integer = input.IndexOf(startString)

@@ -1,7 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "Backup Tools"
+#Region "Save Tools"
     Private Sub btnSaveTools_Click(sender As Object, e As EventArgs) Handles btnSaveTools.Click
         ' Error messages gather here one per line, and nothing is saved while any remain.
         Dim _allErrors As String = ""
@@ -90,7 +90,7 @@ Partial Public Class Form1
     End Sub
 
 #End Region
-#Region "Home Tab"
+#Region "Start Pack and Form Helpers"
 
     Private Sub btnCheckAllCarts_Click(sender As Object, e As EventArgs) Handles btnCheckAllCarts.Click
         ckCarts_Maximum.Checked = True
