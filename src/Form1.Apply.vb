@@ -409,13 +409,13 @@ Partial Public Class Form1
                     ' name contains a dot is therefore never entered.
                     For Each di_Dir_Current As FileSystemInfo In diSub.EnumerateFileSystemInfos
                         Try
-                            str_Error_CurrentDir = di_Dir_Current.FullName.ToString
+                            str_Error_CurrentDir = di_Dir_Current.FullName
                             If di_Dir_Current.Extension = "" Then
                                 ' The world save folder is skipped at the top level.
                                 If di_Dir_Current.Name = "DefaultWorld" Then Continue For
                                 ' Braces are stripped from every path before a DirectoryInfo is
                                 ' built from it. The same stripping repeats at each deeper level.
-                                Dim di_DirMods As New DirectoryInfo(Replace(Replace(di_Dir_Current.FullName.ToString, "{", ""), "}", ""))
+                                Dim di_DirMods As New DirectoryInfo(Replace(Replace(di_Dir_Current.FullName, "{", ""), "}", ""))
                                 ' Any top-level folder whose path ends in "Mods" is entered, not
                                 ' only one named exactly Mods.
                                 If di_DirMods.ToString.EndsWith("Mods") Then
@@ -440,7 +440,7 @@ Partial Public Class Form1
                                             ' extensionless entries, and if it throws, the Catch
                                             ' below skips the entry.
                                             If entryTwo.Extension = "" Or FileAttributes.Directory = File.GetAttributes(tmp) Then
-                                                Dim di_Dir_Current_Two As New DirectoryInfo(Replace(Replace(entryTwo.FullName.ToString, "{", ""), "}", ""))
+                                                Dim di_Dir_Current_Two As New DirectoryInfo(Replace(Replace(entryTwo.FullName, "{", ""), "}", ""))
                                                 If di_Dir_Current_Two.ToString.EndsWith(strModsFolder) Then
 
                                                     ' Each nesting level below repeats one rule: a
@@ -451,48 +451,48 @@ Partial Public Class Form1
                                                     ' below __core__ or UserCode are never processed.
                                                     For Each entryThree As FileSystemInfo In di_Dir_Current_Two.EnumerateFileSystemInfos
                                                         Try
-                                                            str_Error_CurrentDir = entryThree.FullName.ToString
+                                                            str_Error_CurrentDir = entryThree.FullName
                                                             ' At this level an empty extension marks a folder.
                                                             ' The deeper levels use isDir on the full path
                                                             ' instead.
                                                             If entryThree.Extension = "" Then
-                                                                Dim di_Dir_Current_Three As New DirectoryInfo(Replace(Replace(entryThree.FullName.ToString, "{", ""), "}", ""))
+                                                                Dim di_Dir_Current_Three As New DirectoryInfo(Replace(Replace(entryThree.FullName, "{", ""), "}", ""))
                                                                 For Each entryFour As FileSystemInfo In di_Dir_Current_Three.EnumerateFileSystemInfos
-                                                                    str_Error_CurrentDir = entryFour.FullName.ToString
+                                                                    str_Error_CurrentDir = entryFour.FullName
                                                                     Try
                                                                         ' Each inner entry has its own Try, so a failure on
                                                                         ' one file or folder skips only that entry and the
                                                                         ' walk goes on to the next.
                                                                         If isDir(entryFour.FullName) Then
-                                                                            Dim di_Dir_Current_Four As New DirectoryInfo(Replace(Replace(entryFour.FullName.ToString, "{", ""), "}", ""))
+                                                                            Dim di_Dir_Current_Four As New DirectoryInfo(Replace(Replace(entryFour.FullName, "{", ""), "}", ""))
                                                                             For Each entryFive As FileSystemInfo In di_Dir_Current_Four.EnumerateFileSystemInfos
-                                                                                str_Error_CurrentDir = entryFive.FullName.ToString
+                                                                                str_Error_CurrentDir = entryFive.FullName
                                                                                 Try
                                                                                     If isDir(entryFive.FullName) Then
 
-                                                                                        Dim di_Dir_Current_Five As New DirectoryInfo(Replace(Replace(entryFive.FullName.ToString, "{", ""), "}", ""))
+                                                                                        Dim di_Dir_Current_Five As New DirectoryInfo(Replace(Replace(entryFive.FullName, "{", ""), "}", ""))
                                                                                         For Each entrySix As FileSystemInfo In di_Dir_Current_Five.EnumerateFileSystemInfos
-                                                                                            str_Error_CurrentDir = entrySix.FullName.ToString
+                                                                                            str_Error_CurrentDir = entrySix.FullName
                                                                                             Try
                                                                                                 If isDir(entrySix.FullName) Then
-                                                                                                    Dim di_Dir_Current_Six As New DirectoryInfo(Replace(Replace(entrySix.FullName.ToString, "{", ""), "}", ""))
+                                                                                                    Dim di_Dir_Current_Six As New DirectoryInfo(Replace(Replace(entrySix.FullName, "{", ""), "}", ""))
                                                                                                     For Each entrySeven As FileSystemInfo In di_Dir_Current_Six.EnumerateFileSystemInfos
-                                                                                                        str_Error_CurrentDir = entrySeven.FullName.ToString
+                                                                                                        str_Error_CurrentDir = entrySeven.FullName
                                                                                                         Try
                                                                                                             If isDir(entrySeven.FullName) Then
-                                                                                                                Dim di_Dir_Current_Seven As New DirectoryInfo(Replace(Replace(entrySeven.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                Dim di_Dir_Current_Seven As New DirectoryInfo(Replace(Replace(entrySeven.FullName, "{", ""), "}", ""))
                                                                                                                 For Each entryEight As FileSystemInfo In di_Dir_Current_Seven.EnumerateFileSystemInfos
-                                                                                                                    str_Error_CurrentDir = entryEight.FullName.ToString
+                                                                                                                    str_Error_CurrentDir = entryEight.FullName
                                                                                                                     Try
                                                                                                                         If isDir(entryEight.FullName) Then
-                                                                                                                            Dim di_Dir_Current_Eight As New DirectoryInfo(Replace(Replace(entryEight.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                            Dim di_Dir_Current_Eight As New DirectoryInfo(Replace(Replace(entryEight.FullName, "{", ""), "}", ""))
                                                                                                                             For Each entryNine As FileSystemInfo In di_Dir_Current_Eight.EnumerateFileSystemInfos
-                                                                                                                                str_Error_CurrentDir = entryNine.FullName.ToString
+                                                                                                                                str_Error_CurrentDir = entryNine.FullName
                                                                                                                                 Try
                                                                                                                                     If isDir(entryNine.FullName) Then
-                                                                                                                                        Dim di_Dir_Current_Nine As New DirectoryInfo(Replace(Replace(entryNine.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                                        Dim di_Dir_Current_Nine As New DirectoryInfo(Replace(Replace(entryNine.FullName, "{", ""), "}", ""))
                                                                                                                                         For Each entryTen As FileSystemInfo In di_Dir_Current_Nine.EnumerateFileSystemInfos
-                                                                                                                                            str_Error_CurrentDir = entryTen.FullName.ToString
+                                                                                                                                            str_Error_CurrentDir = entryTen.FullName
                                                                                                                                             Try
                                                                                                                                                 ' This is the deepest level. A folder here is
                                                                                                                                                 ' deliberately left empty-handed and not entered,
@@ -502,11 +502,11 @@ Partial Public Class Form1
                                                                                                                                                     ' The whole file is read and the reader closed
                                                                                                                                                     ' before DoChanges runs, so this reader no longer
                                                                                                                                                     ' holds the file when DoChanges receives its path.
-                                                                                                                                                    Dim sr As New System.IO.StreamReader(Replace(Replace(entryTen.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                                                    Dim sr As New System.IO.StreamReader(Replace(Replace(entryTen.FullName, "{", ""), "}", ""))
                                                                                                                                                     Dim str As String = sr.ReadToEnd()
                                                                                                                                                     sr.Close()
                                                                                                                                                     sr.Dispose()
-                                                                                                                                                    DoChanges(str, entryTen.FullName.ToString)
+                                                                                                                                                    DoChanges(str, entryTen.FullName)
                                                                                                                                                     ' The counter advances only after DoChanges returns.
                                                                                                                                                     ' A file whose read or DoChanges call throws is
                                                                                                                                                     ' skipped and does not count toward progress.
@@ -528,11 +528,11 @@ Partial Public Class Form1
                                                                                                                                         Next
 
                                                                                                                                     ElseIf entryNine.Extension = ".cs" Then
-                                                                                                                                        Dim sr As New System.IO.StreamReader(Replace(Replace(entryNine.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                                        Dim sr As New System.IO.StreamReader(Replace(Replace(entryNine.FullName, "{", ""), "}", ""))
                                                                                                                                         Dim str As String = sr.ReadToEnd()
                                                                                                                                         sr.Close()
                                                                                                                                         sr.Dispose()
-                                                                                                                                        DoChanges(str, entryNine.FullName.ToString)
+                                                                                                                                        DoChanges(str, entryNine.FullName)
                                                                                                                                         CurrentProcess += 1
                                                                                                                                         Try
                                                                                                                                             ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -546,11 +546,11 @@ Partial Public Class Form1
                                                                                                                             Next
 
                                                                                                                         ElseIf entryEight.Extension = ".cs" Then
-                                                                                                                            Dim sr As New System.IO.StreamReader(Replace(Replace(entryEight.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                            Dim sr As New System.IO.StreamReader(Replace(Replace(entryEight.FullName, "{", ""), "}", ""))
                                                                                                                             Dim str As String = sr.ReadToEnd()
                                                                                                                             sr.Close()
                                                                                                                             sr.Dispose()
-                                                                                                                            DoChanges(str, entryEight.FullName.ToString)
+                                                                                                                            DoChanges(str, entryEight.FullName)
                                                                                                                             CurrentProcess += 1
                                                                                                                             Try
                                                                                                                                 ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -564,11 +564,11 @@ Partial Public Class Form1
                                                                                                                 Next
 
                                                                                                             ElseIf entrySeven.Extension = ".cs" Then
-                                                                                                                Dim sr As New System.IO.StreamReader(Replace(Replace(entrySeven.FullName.ToString, "{", ""), "}", ""))
+                                                                                                                Dim sr As New System.IO.StreamReader(Replace(Replace(entrySeven.FullName, "{", ""), "}", ""))
                                                                                                                 Dim str As String = sr.ReadToEnd()
                                                                                                                 sr.Close()
                                                                                                                 sr.Dispose()
-                                                                                                                DoChanges(str, entrySeven.FullName.ToString)
+                                                                                                                DoChanges(str, entrySeven.FullName)
                                                                                                                 CurrentProcess += 1
                                                                                                                 Try
                                                                                                                     ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -582,11 +582,11 @@ Partial Public Class Form1
                                                                                                     Next
 
                                                                                                 ElseIf entrySix.Extension = ".cs" Then
-                                                                                                    Dim sr As New System.IO.StreamReader(Replace(Replace(entrySix.FullName.ToString, "{", ""), "}", ""))
+                                                                                                    Dim sr As New System.IO.StreamReader(Replace(Replace(entrySix.FullName, "{", ""), "}", ""))
                                                                                                     Dim str As String = sr.ReadToEnd()
                                                                                                     sr.Close()
                                                                                                     sr.Dispose()
-                                                                                                    DoChanges(str, entrySix.FullName.ToString)
+                                                                                                    DoChanges(str, entrySix.FullName)
                                                                                                     CurrentProcess += 1
                                                                                                     Try
                                                                                                         ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -600,11 +600,11 @@ Partial Public Class Form1
                                                                                         Next
 
                                                                                     ElseIf entryFive.Extension = ".cs" Then
-                                                                                        Dim sr As New System.IO.StreamReader(Replace(Replace(entryFive.FullName.ToString, "{", ""), "}", ""))
+                                                                                        Dim sr As New System.IO.StreamReader(Replace(Replace(entryFive.FullName, "{", ""), "}", ""))
                                                                                         Dim str As String = sr.ReadToEnd()
                                                                                         sr.Close()
                                                                                         sr.Dispose()
-                                                                                        DoChanges(str, entryFive.FullName.ToString)
+                                                                                        DoChanges(str, entryFive.FullName)
                                                                                         CurrentProcess += 1
                                                                                         Try
                                                                                             ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -620,11 +620,11 @@ Partial Public Class Form1
                                                                             ' At this level and the shallower ones, the file
                                                                             ' path is opened as it stands, without stripping
                                                                             ' braces.
-                                                                            Dim sr As New System.IO.StreamReader(entryFour.FullName.ToString)
+                                                                            Dim sr As New System.IO.StreamReader(entryFour.FullName)
                                                                             Dim str As String = sr.ReadToEnd()
                                                                             sr.Close()
                                                                             sr.Dispose()
-                                                                            DoChanges(str, entryFour.FullName.ToString)
+                                                                            DoChanges(str, entryFour.FullName)
                                                                             CurrentProcess += 1
                                                                             Try
                                                                                 ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -639,11 +639,11 @@ Partial Public Class Form1
                                                                 Next
 
                                                             ElseIf entryThree.Extension = ".cs" Then
-                                                                Dim sr As New System.IO.StreamReader(entryThree.FullName.ToString)
+                                                                Dim sr As New System.IO.StreamReader(entryThree.FullName)
                                                                 Dim str As String = sr.ReadToEnd()
                                                                 sr.Close()
                                                                 sr.Dispose()
-                                                                DoChanges(str, entryThree.FullName.ToString)
+                                                                DoChanges(str, entryThree.FullName)
                                                                 CurrentProcess += 1
                                                                 Try
                                                                     ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -659,11 +659,11 @@ Partial Public Class Form1
                                                     Continue For
                                                 End If
                                             ElseIf entryTwo.Extension = ".cs" Then
-                                                Dim sr As New System.IO.StreamReader(entryTwo.FullName.ToString)
+                                                Dim sr As New System.IO.StreamReader(entryTwo.FullName)
                                                 Dim str As String = sr.ReadToEnd()
                                                 sr.Close()
                                                 sr.Dispose()
-                                                DoChanges(str, entryTwo.FullName.ToString)
+                                                DoChanges(str, entryTwo.FullName)
                                                 CurrentProcess += 1
                                                 Try
                                                     ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)
@@ -676,16 +676,16 @@ Partial Public Class Form1
                                         End Try
                                         ' Runs after each Mods child, whether it was walked,
                                         ' skipped or failed.
-                                        str_Error_CurrentDir = entryTwo.FullName.ToString
+                                        str_Error_CurrentDir = entryTwo.FullName
                                     Next
 
                                 End If
                             ElseIf di_Dir_Current.Extension = ".cs" Then
-                                Dim sr As New System.IO.StreamReader(di_Dir_Current.FullName.ToString)
+                                Dim sr As New System.IO.StreamReader(di_Dir_Current.FullName)
                                 Dim str As String = sr.ReadToEnd()
                                 sr.Close()
                                 sr.Dispose()
-                                DoChanges(str, di_Dir_Current.FullName.ToString)
+                                DoChanges(str, di_Dir_Current.FullName)
                                 CurrentProcess += 1
                                 Try
                                     ProgressBar1.Value = Math.Round(((CurrentProcess * 100) / numberOfFiles), 2)

@@ -140,9 +140,7 @@ Partial Public Class Form1
                     ' "ShirtItem". The save rebuilds the file name by adding ".override.cs" back.
                     dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(0).Value = Replace(Replace(tmpfileFound.Name, ".cs", ""), ".override", "")
 
-                    Dim temp As New ArrayList
-                    temp.Clear()
-                    temp = ClothingAtrib(tmpfileFound.FullName)
+                    Dim temp As ArrayList = ClothingAtrib(tmpfileFound.FullName)
                     dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(1).Value = temp(0) '------- Max Calorie
                     dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(2).Value = temp(1) '------- Max Carry Weight
                     dbClothing.Rows(dbClothing.Rows.Count - 1).Cells(3).Value = temp(2) '------- Calorie Rate

@@ -217,8 +217,8 @@ Partial Public Class Form1
         End If
 
         'checksDone, let's start
-        Dim _uppath As String = serverPathString
-        If _uppath.EndsWith("/") Or _uppath.EndsWith("\") Then _uppath = serverPathString & "Mods\__core__\AutoGen\" Else _uppath = serverPathString & "\Mods\__core__\AutoGen\"
+        Dim _autoGenPath As String = serverPathString
+        If _autoGenPath.EndsWith("/") Or _autoGenPath.EndsWith("\") Then _autoGenPath = serverPathString & "Mods\__core__\AutoGen\" Else _autoGenPath = serverPathString & "\Mods\__core__\AutoGen\"
 
         ' Confirmation is asked only when rows exist, and No is the default button. Clearing drops
         ' every checkbox and amount entered.
@@ -255,8 +255,8 @@ Partial Public Class Form1
         ' Each listed subfolder of __core__\AutoGen must exist, since enumerating a missing
         ' directory throws.
         For i = 0 To foldersToScan.Count - 1 Step 1
-            Dim dirTreeView As New DirectoryInfo(_uppath & foldersToScan(i))
-            For Each entry As FileSystemInfo In dirTreeView.EnumerateFileSystemInfos()
+            Dim dirToScan As New DirectoryInfo(_autoGenPath & foldersToScan(i))
+            For Each entry As FileSystemInfo In dirToScan.EnumerateFileSystemInfos()
                 If entry.FullName.EndsWith(".cs") Then
                     dbINGREDIENTS.Rows.Add()
                     ' Every ".cs" is removed from the name, not only the extension.
@@ -288,9 +288,7 @@ Partial Public Class Form1
         If dbTools.Rows.Count = 0 Then Load_Tools()
         If dbTools.Rows.Count = 0 Then Exit Sub
         Dim _content As String = My.Resources.ToolDurability
-        Dim _durabilityArray As New ArrayList
-        _durabilityArray.Clear()
-        _durabilityArray = Utilities.Split_Array(_content)
+        Dim _durabilityArray As ArrayList = Utilities.Split_Array(_content)
         ' Durabilities are assigned by position, so the resource order must match the tool row
         ' order. The resource must not hold more values than there are tool rows.
         For i = 0 To _durabilityArray.Count - 1 Step 1

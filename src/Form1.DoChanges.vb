@@ -92,7 +92,7 @@ Partial Public Class Form1
                     End If
                     If isDirt Or isSand Then
                         If line.Contains("MaxStackSize") Then
-                            Dim val As String = getValue(line.ToString, "MaxStackSize")
+                            Dim val As String = getValue(line, "MaxStackSize")
                             fs = Replace(fs, "[MaxStackSize(" & val & ")]", "[MaxStackSize(" & txtStorageStackSize.Text & ")]")
                         End If
                     End If

@@ -5,9 +5,6 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Private Function Get_FoodNutrition(f As String) As ArrayList 'This sub gets Carbs, Vitamins, Protein and Fat from food items and splts them into an array
-        Dim FoodNutritionArray As New ArrayList
-        FoodNutritionArray.Clear()
-
         Dim reader As New System.IO.StreamReader(f) 'Read filedata to memory
         Dim filedata As String = reader.ReadToEnd
         reader.Close()
@@ -29,13 +26,12 @@ Partial Public Class Form1
         If TempVar.EndsWith(";") = False Then
             TempVar = TempVar & ";"
         End If
-        FoodNutritionArray = Utilities.Split_Array(TempVar)
-        Return FoodNutritionArray
+        Return Utilities.Split_Array(TempVar)
     End Function
 
     Private Function ClothingAtrib(f As String) As ArrayList 'This sub gets cloth items and splts them into an array
-        Dim FoodNutritionArray As New ArrayList
-        FoodNutritionArray.Clear()
+        Dim ClothingAttributes As New ArrayList
+        ClothingAttributes.Clear()
 
         Dim reader As New System.IO.StreamReader(f) 'Read filedata to memory
         Dim filedata As String = reader.ReadToEnd
@@ -43,17 +39,16 @@ Partial Public Class Form1
         reader.Dispose()
         ' This pattern includes a CRLF and eight spaces, so the file must use exactly that layout.
         Dim TempVar As String = GetFoodNutrition(filedata, "private static Dictionary<UserStatType, float> flatStats = new Dictionary<UserStatType, float>()" & vbCrLf & "        {")
-        Dim TempVar2 As String = GetClothFunction(filedata, "private static Dictionary<UserStatType, float> flatStats = new Dictionary<UserStatType, float>()")
         Dim ClothDescr As String = GetClothDescr(filedata)
         ' The order is fixed: five stats by index, then the description.
-        FoodNutritionArray.Add(GetCloth(TempVar, "MaxCalories"))
-        FoodNutritionArray.Add(GetCloth(TempVar, "MaxCarryWeight"))
-        FoodNutritionArray.Add(GetCloth(TempVar, "CalorieRate"))
-        FoodNutritionArray.Add(GetCloth(TempVar, "MovementSpeed"))
-        FoodNutritionArray.Add(GetCloth(TempVar, "DetectionRange"))
-        FoodNutritionArray.Add(ClothDescr)
+        ClothingAttributes.Add(GetCloth(TempVar, "MaxCalories"))
+        ClothingAttributes.Add(GetCloth(TempVar, "MaxCarryWeight"))
+        ClothingAttributes.Add(GetCloth(TempVar, "CalorieRate"))
+        ClothingAttributes.Add(GetCloth(TempVar, "MovementSpeed"))
+        ClothingAttributes.Add(GetCloth(TempVar, "DetectionRange"))
+        ClothingAttributes.Add(ClothDescr)
 
-        Return FoodNutritionArray
+        Return ClothingAttributes
     End Function
 
     Private Function GetCalories(f As String) As String 'This sub gets Calories from a item file.

@@ -68,9 +68,7 @@ Partial Public Class Form1
                 ' "Bread.cs" both show as "Bread". Saving always writes to the ".override.cs"
                 ' name.
                 dbReceipies.Rows(dbReceipies.Rows.Count - 1).Cells(0).Value = Replace(Replace(FI.Name, ".cs", ""), ".override", "")
-                Dim returns As New ArrayList
-                returns.Clear()
-                returns = Get_FoodNutrition(FI.FullName)
+                Dim returns As ArrayList = Get_FoodNutrition(FI.FullName)
                 ' Get_FoodNutrition must return at least four items, in the order carbs, fat,
                 ' protein, vitamins. The save builds its Nutrients line from columns 1 to 4 in
                 ' that same order.

@@ -294,17 +294,17 @@ ReStart:
 
             ' The UserCode override is preferred whenever it exists. The __core__ defaults file is
             ' used otherwise.
-            Dim _MainPath2 As String = serverPathString
-            If (_MainPath2.EndsWith("/")) Or (_MainPath2.EndsWith("\")) Then
-                _MainPath2 = serverPathString & "Mods\__core__\Player\PlayerDefaults.cs"
+            Dim _PlayerDefaultsPath As String = serverPathString
+            If (_PlayerDefaultsPath.EndsWith("/")) Or (_PlayerDefaultsPath.EndsWith("\")) Then
+                _PlayerDefaultsPath = serverPathString & "Mods\__core__\Player\PlayerDefaults.cs"
                 If System.IO.File.Exists(serverPathString & "\Mods\UserCode\Player\PlayerDefaults.override.cs") Then
-                    _MainPath2 = serverPathString & "\Mods\UserCode\Player\PlayerDefaults.override.cs"
+                    _PlayerDefaultsPath = serverPathString & "\Mods\UserCode\Player\PlayerDefaults.override.cs"
                 End If
             Else
                 If System.IO.File.Exists(serverPathString & "\Mods\UserCode\Player\PlayerDefaults.override.cs") Then
-                    _MainPath2 = serverPathString & "\Mods\UserCode\Player\PlayerDefaults.override.cs"
+                    _PlayerDefaultsPath = serverPathString & "\Mods\UserCode\Player\PlayerDefaults.override.cs"
                 Else
-                    _MainPath2 = serverPathString & "\Mods\__core__\Player\PlayerDefaults.cs"
+                    _PlayerDefaultsPath = serverPathString & "\Mods\__core__\Player\PlayerDefaults.cs"
                 End If
             End If
 
@@ -314,7 +314,7 @@ ReStart:
             ' This parse depends on exact indentation: four spaces before the method signature,
             ' twelve before each entry, and eight before the closing "};". A file laid out any
             ' other way yields no entries.
-            For Each line As String In System.IO.File.ReadLines(_MainPath2)
+            For Each line As String In System.IO.File.ReadLines(_PlayerDefaultsPath)
                 If line.StartsWith("    public static Dictionary<Type, int> GetDefaultCampsiteInventory()") Then
                     _iCaught = True
                 End If
@@ -335,11 +335,9 @@ ReStart:
 end1:
 
             For i As Integer = 0 To _CampSite.Count - 1 Step 1
-                Dim _Temp As New ArrayList
-                _Temp.Clear()
                 ' Element 0 is compared with the type name in column 3, and element 1 becomes the
                 ' count in column 1.
-                _Temp = Utilities.Split_Array(_CampSite(i))
+                Dim _Temp As ArrayList = Utilities.Split_Array(_CampSite(i))
 
                 For i2 = 0 To dbPSPFood.Rows.Count - 1 Step 1
                     If dbPSPFood.Rows(i2).Cells(3).Value = _Temp(0) Then

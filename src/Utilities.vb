@@ -24,7 +24,7 @@ Public Class Utilities
             If _val = "" Then
                 ORArray.Add(" ")
             Else
-                ORArray.Add(_val.ToString)
+                ORArray.Add(_val)
             End If
 
             Try
