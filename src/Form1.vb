@@ -3941,7 +3941,7 @@ Partial Public Class Form1
 	Friend WithEvents btnLoadReceipe As System.Windows.Forms.Button
 	''' <summary>
 	''' OrigCarbs and OrigCalories here are grid columns. They are separate from the OrigCarbsVar
-	''' and OrigCaloriesVar string fields declared above.
+	''' and OrigCaloriesVar string fields declared in Form1.Helpers.vb.
 	''' </summary>
 	Friend WithEvents FoodName As System.Windows.Forms.DataGridViewTextBoxColumn
 	Friend WithEvents FoodCarbs As System.Windows.Forms.DataGridViewTextBoxColumn
