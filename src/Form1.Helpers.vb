@@ -697,37 +697,6 @@ Partial Public Class Form1
 
     End Function
     ''' <summary>
-    ''' Same as GetFunction, but the text ends at the first "};".
-    ''' </summary>
-    Private Function GetClothFunction(SearchString As String, FunctionName As String) As Object
-
-        ' Prepare the values.
-        Dim input As String = SearchString
-        Dim startString As String = FunctionName & vbCrLf & "        {"
-        Dim stopString As String = "};"
-
-        ' Get index of start string.
-        Dim startIndex As Integer = input.IndexOf(startString)
-
-        ' Get index of stop string.
-        Dim stopIndex As Integer = input.IndexOf(stopString, startIndex + 1)
-
-        ' Proceed if both delimiters were found.
-        If startIndex > -1 AndAlso stopIndex > -1 Then
-
-
-            ' Get string between delimeters.
-            Dim value As String = Mid(input, startIndex + startString.Length + 1, stopIndex - startIndex - startString.Length)
-
-
-            'delete empty rows
-            value = Regex.Replace(value, "^\s+$[\r\n]*", "", RegexOptions.Multiline)
-            Return value
-        End If
-        Return ""
-
-    End Function
-    ''' <summary>
     ''' Returns the argument of the first "return Localizer.DoStr(" up to ");", quotes included.
     ''' </summary>
     Private Function GetClothDescr(SearchString As String) As Object
@@ -759,7 +728,8 @@ Partial Public Class Form1
 
     End Function
     ''' <summary>
-    ''' Like GetClothFunction, but the opening brace is indented by four spaces.
+    ''' Like GetFunction, but the text ends at the first "};" and the opening brace is indented
+    ''' by four spaces.
     ''' </summary>
     Private Function GetFunctionPlayerDefault(SearchString As String, FunctionName As String) As Object
 
